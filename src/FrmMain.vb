@@ -8,6 +8,8 @@ Partial Friend Class FrmMain
     Public WithEvents InCombo As System.Windows.Forms.ComboBox
     Public WithEvents TxtMidi As System.Windows.Forms.RichTextBox
     Public WithEvents cmdOpenMidi As System.Windows.Forms.Button
+    Public WithEvents cmdCloseMidi As System.Windows.Forms.Button
+    Public WithEvents CmdShow As System.Windows.Forms.Button
     Public WithEvents Button28 As System.Windows.Forms.Button
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Button29 As System.Windows.Forms.Button

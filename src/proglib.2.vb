@@ -15,6 +15,8 @@ Partial Public Class proglib
     Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
     Friend WithEvents TrackBar3 As System.Windows.Forms.TrackBar
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         On Error GoTo lab1

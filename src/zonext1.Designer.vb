@@ -9,6 +9,8 @@ Partial Class zonext1
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents TrackBar10 As System.Windows.Forms.TrackBar
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents Label11 As System.Windows.Forms.Label
