@@ -8,7 +8,24 @@ Partial Public Class Tones
     Friend WithEvents TextBox2 As Windows.Forms.TextBox
     Friend WithEvents TextBox3 As Windows.Forms.TextBox
 
-    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    ''' <summary>
+    ''' Fills the grid from Tones.txt beside the program: one record a line, seven fields split
+    ''' by commas, so a name must not contain a comma. The records land in rows 1 to 1472 of the
+    ''' 1473 rows added and row 0 stays blank, so the search starts at row 1.
+    ''' </summary>
+    Private Sub Tones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim toneList() As String = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "Tones.txt"))
+        DataGridView1.Rows.Add(1473)
+        For i = 1 To 1472
+            Dim fields() As String = Split(toneList(i - 1), ",")
+            For ii = 0 To 6
+                DataGridView1.Item(ii, i).Value = fields(ii)
+            Next
+        Next
+        adatarow = 1
+    End Sub
+
+    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
         ' Three messages go to addresses 32, 33 and 34 in that order: the fixed value 84, then
         ' cell 5, then cell 6.
@@ -43,7 +60,7 @@ Partial Public Class Tones
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Dim s1 As String
         s1 = TextBox1.Text
@@ -66,7 +83,7 @@ Partial Public Class Tones
         adatarow = 1
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         TextBox1.Text = ""
 
         ' This is the same row range the search walks.
@@ -79,7 +96,7 @@ Partial Public Class Tones
         adatarow = 1
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         'Get Current Tone in Memory - used to show which tone is selected when using PC81 etc.
 

@@ -18,7 +18,7 @@ Partial Public Class proglib
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         On Error GoTo lab1
         CheckBox3.Checked = False
         RichTextBox1.Text = ""
@@ -124,13 +124,35 @@ lab1:
     End Sub
 
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Asks the instrument for the current program's name, the first 16 bytes of the program
+    ''' common area at 10 00 00 00, and puts the 16 characters of the reply into progname1 and
+    ''' TextBox2. A missing reply makes Convert throw, which Button9's loop takes to lab1.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' Address 10 00 00 00, size 00 00 00 10: the sum is 32, so the checksum is 96, sent as 60.
+        sysxz = "F0 41 10 00 00 75 11 10 00 00 00 00 00 00 10 60 F7"
+        FrmMain.Midilong()
+        FrmMain.CmdShow.PerformClick()
+
+        ' RichTextBox1 holds the list, so the reply is read from TxtMidi itself.
+        Dim reply As String = FrmMain.TxtMidi.Text
+        Dim i As Integer
+        progname1 = ""
+        ' Data byte i of the reply starts at character 34 + 3i.
+        For i = 0 To 15
+            progname1 = progname1 & Chr(Convert.ToInt32(Mid(reply, 34 + 3 * i, 2), 16))
+        Next i
+        TextBox2.Text = progname1
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ' The list is cleared before the dialog opens, so cancelling leaves it empty.
         RichTextBox1.Text = ""
         Dim openFileDialog1 As New OpenFileDialog()
         openFileDialog1.Filter = "txt Files|*.txt"
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            RichTextBox1.LoadFile(openFileDialog1.FileName)
+            RichTextBox1.LoadFile(openFileDialog1.FileName, RichTextBoxStreamType.PlainText)
 
 
         End If
@@ -141,7 +163,7 @@ lab1:
     ''' <summary>
     ''' This uses the same 16-character format as the bulk load and rewrites TextBox5 in place.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If Len(TextBox5.Text) > 16 Then TextBox5.Text = Mid(TextBox5.Text, 1, 16)
         Do Until Len(TextBox5.Text) >= 16
             TextBox5.Text = TextBox5.Text & "."
@@ -149,13 +171,13 @@ lab1:
         RichTextBox1.Text = RichTextBox1.Text & ComboBox1.Text & " " & ComboBox2.Text & " " & TextBox5.Text & " "
     End Sub
 
-    Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll
         ToolTip1.SetToolTip(TrackBar1, TrackBar1.Value)
     End Sub
-    Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar2.Scroll
         ToolTip1.SetToolTip(TrackBar2, TrackBar2.Value)
     End Sub
-    Private Sub TrackBar3_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TrackBar3_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar3.Scroll
         ToolTip1.SetToolTip(TrackBar3, TrackBar3.Value)
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class proglib
     ''' columns, or the indexer below throws. The fifteen bank letters times twenty numbers give
     ''' the 300 records the parser expects.
     ''' </summary>
-    Private Sub proglib_Load(sender As Object, e As EventArgs)
+    Private Sub proglib_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'COMBOBOXの設定
         ComboBox1.Items.Add("A")
         ComboBox1.Items.Add("B")
