@@ -52,7 +52,7 @@ Partial Friend Class FrmMain
     Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Sub frmain_Load(sender As Object, e As EventArgs)
+    Private Sub frmain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim databufstring As String
         Dim i, j, m As Integer
         adatarow2 = 1
@@ -123,7 +123,7 @@ Partial Friend Class FrmMain
         Next i
 
     End Sub
-    Private Sub cmdCloseMidi_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub cmdCloseMidi_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdCloseMidi.Click
         CloseMidiPort()
         cmdOpenMidi.BackColor = Color.LightPink
         ' The device indices are stored straight under HKEY_CURRENT_USER, and only here. Closing
@@ -133,7 +133,7 @@ Partial Friend Class FrmMain
 
     End Sub
 
-    Private Sub cmdOpenMidi_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub cmdOpenMidi_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdOpenMidi.Click
         ' The text is kept only when both ports are already open.
         If Not MidiOpenIn Or Not MidiOpenOut Then
             TxtMidi.Text = ""
@@ -141,7 +141,7 @@ Partial Friend Class FrmMain
         OpenMidiPort()
         cmdOpenMidi.BackColor = Color.GreenYellow
     End Sub
-    Private Sub CmdShow_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub CmdShow_Click(eventSender As Object, eventArgs As EventArgs) Handles CmdShow.Click
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
@@ -186,7 +186,7 @@ Partial Friend Class FrmMain
         End If
     End Sub
 
-    Private Sub FrmMain_Load(eventSender As Object, eventArgs As EventArgs)
+    Private Sub FrmMain_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim platform As System.PlatformID
         Dim MajorVersion As Integer
@@ -237,16 +237,16 @@ Partial Friend Class FrmMain
     End Sub
 
 
-    Private Sub frmMain_FormClosed(eventSender As Object, eventArgs As FormClosedEventArgs)
+    Private Sub frmMain_FormClosed(eventSender As Object, eventArgs As FormClosedEventArgs) Handles MyBase.FormClosed
         Call CloseMidiPort()
     End Sub
 
-    Private Sub InCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs)
+    Private Sub InCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs) Handles InCombo.SelectedIndexChanged
         ' SelectedIndex is -1 when nothing is selected, and that -1 is what gets stored on close.
         mDevIn = InCombo.SelectedIndex
     End Sub
 
-    Private Sub OutCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs)
+    Private Sub OutCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs) Handles OutCombo.SelectedIndexChanged
         mDevOut = OutCombo.SelectedIndex
     End Sub
 End Class
