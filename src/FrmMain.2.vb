@@ -23,6 +23,17 @@ Partial Class FrmMain
     ''' </summary>
     Public millisecond11 As Long
 
+    Private Sub Button10_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button10.MouseDown
+        nn = CInt(TextBox1.Text)
+        seqnote()
+        mshstr = "9" & Hex(TrackBar3.Value) & Hex(nn) & Hex(TrackBar1.Value)
+        Call MidiInOut.MidiSendShort(mshstr)
+        If CheckBox2.Checked = True Then
+            seqtime(noteonn) = ((DateTime.Now - New DateTime(1970, 1, 1)).TotalMilliseconds - millisecond11) / 1000
+            noteonn = noteonn + 1
+        End If
+    End Sub
+
     ''' <summary>
     ''' Release of the key at offset 0. It sends a note-on with velocity 0, which MIDI receivers
     ''' treat as a note-off, so status nibble 9 serves both press and release.

@@ -475,5 +475,71 @@ L1:     DataGridView1.Refresh()
         Midilong()
     End Sub
 
+    Private Sub Check3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check3.CheckedChanged
+        TrackMidi = Check3.Checked
+    End Sub
+
+    Private Sub Check4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check4.CheckedChanged
+        PassSysex = Check4.Checked
+    End Sub
+
+    ''' <summary>Plays the base note on the chosen channel at the chosen velocity, then releases it.</summary>
+    Private Sub cmdTestTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestTone.Click
+        nn = CInt(TextBox1.Text)
+        MidiSendShort("9" & Hex(TrackBar3.Value) & Hex(nn) & Hex(TrackBar1.Value))
+        Threading.Thread.Sleep(300)
+        MidiSendShort("9" & Hex(TrackBar3.Value) & Hex(nn) & Hex(0))
+    End Sub
+
+    ''' <summary>General MIDI System On.</summary>
+    Private Sub cmdGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGM.Click
+        sysxz = "F0 7E 7F 09 01 F7"
+        Midilong()
+    End Sub
+
+    ''' <summary>
+    ''' Ticking the box starts a capture: the counts start again at 0, millisecond11 is now on the
+    ''' clock the key handlers read, and seqtime has two slots a note for the 19 notes of seqnote.
+    ''' </summary>
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked Then
+            seqnote1 = 0
+            noteonn = 0
+            millisecond11 = (DateTime.Now - New DateTime(1970, 1, 1)).TotalMilliseconds
+            ReDim seqtime(2 * 19)
+        End If
+    End Sub
+
+    Private Sub SysexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysexToolStripMenuItem.Click
+        Progedit.Show()
+    End Sub
+
+    Private Sub ZoneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoneToolStripMenuItem.Click
+        zone.Show()
+    End Sub
+
+    Private Sub ExtZoneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtZoneToolStripMenuItem.Click
+        zonext1.Show()
+    End Sub
+
+    Private Sub SympresToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SympresToolStripMenuItem.Click
+        sympres.Show()
+    End Sub
+
+    Private Sub TremToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TremToolStripMenuItem.Click
+        Trem.Show()
+    End Sub
+
+    Private Sub EffectsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EffectsToolStripMenuItem.Click
+        Effects.Show()
+    End Sub
+
+    Private Sub ProglibToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProglibToolStripMenuItem.Click
+        proglib.Show()
+    End Sub
+
+    Private Sub TonesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TonesToolStripMenuItem.Click
+        Tones.Show()
+    End Sub
 
 End Class
