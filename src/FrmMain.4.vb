@@ -266,65 +266,7 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
 
             Dim valz As Integer
             valz = NumericUpDown4.Value
-            ' Mode 1 scales the 0-127 knob value over the span max - min, without adding min.
-            ' Example: min 0, max 64, value 127 gives 64 (hex 40).
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 1 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
-                    If Int(((maxv - minv) * valz) / 127) < 16 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
-                    End If
-                End If
-
-            End If
-
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 2 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-
-                    Dim hby As Integer
-                    Dim lby As Integer
-
-
-                    ' Splits the knob value into high and low nibbles. Mode 2 maps the low nibble
-                    ' 0-15 onto min..max. Example: value hex 35, min 0, max 30 gives lby 5, which
-                    ' maps to 10 (hex 0A).
-                    hby = Math.Floor(valz / 16)
-                    lby = valz - (hby * 16)
-
-                    If (Int(minv + ((maxv - minv) * lby) / 15)) > 15 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
-                    Else
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
-                    End If
-                End If
-
-            End If
-
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 3 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-                    Dim hby As Integer
-                    Dim lby As Integer
-
-
-                    ' Mode 3 uses the high nibble, 0-7 for knob values up to 127.
-                    hby = Math.Floor(valz / 16)
-                    lby = valz - (hby * 16)
-
-                    If (Int(minv + ((maxv - minv) * hby) / 15)) > 15 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
-                    Else
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
-                    End If
-                End If
-
-
-            End If
+            SysexValue(e, valz)
             ' If no mode applies, sysxz keeps its previous content, and that content is shown and
             ' sent again.
             RichTextBox1.Text = sysxz
@@ -342,6 +284,72 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
 L1:     DataGridView1.Refresh()
     End Sub
 
+
+    ''' <summary>
+    ''' Works out sysxz for the row's sysex cell (column 6) from valz by the row's sysex mode
+    ''' (column 9): a click on the cell with NumericUpDown4's value, the mapper with a controller's.
+    ''' </summary>
+    Friend Sub SysexValue(ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal valz As Integer)
+        ' Mode 1 scales the 0-127 knob value over the span max - min, without adding min.
+        ' Example: min 0, max 64, value 127 gives 64 (hex 40).
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 1 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+                sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
+                If Int(((maxv - minv) * valz) / 127) < 16 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
+                End If
+            End If
+
+        End If
+
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 2 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+
+                Dim hby As Integer
+                Dim lby As Integer
+
+
+                ' Splits the knob value into high and low nibbles. Mode 2 maps the low nibble
+                ' 0-15 onto min..max. Example: value hex 35, min 0, max 30 gives lby 5, which
+                ' maps to 10 (hex 0A).
+                hby = Math.Floor(valz / 16)
+                lby = valz - (hby * 16)
+
+                If (Int(minv + ((maxv - minv) * lby) / 15)) > 15 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
+                Else
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
+                End If
+            End If
+
+        End If
+
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 3 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+                Dim hby As Integer
+                Dim lby As Integer
+
+
+                ' Mode 3 uses the high nibble, 0-7 for knob values up to 127.
+                hby = Math.Floor(valz / 16)
+                lby = valz - (hby * 16)
+
+                If (Int(minv + ((maxv - minv) * hby) / 7)) > 15 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
+                Else
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
+                End If
+            End If
+
+
+        End If
+    End Sub
 
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
 

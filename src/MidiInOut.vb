@@ -241,7 +241,57 @@ Module MidiInOut
             SyxCount += n
             InVector(InCount).SyxLength += n
             mSyxOpen = mHdrData(idx).SyxData(n - 1) <> &HF7
+            If PassSysex Then MidiSendLong(mHdrData(idx).SyxData, n)
             midiInAddBuffer(hIn, dwParam1, mHdrSize)
+        ElseIf wMsg = MIM_DATA And MidiOpenIn Then
+            Try
+                mMain.BeginInvoke(New Action(Of Integer)(AddressOf MidiInShort), dwParam1.ToInt32)
+            Catch ex As InvalidOperationException
+            End Try
         End If
+    End Sub
+
+    ''' <summary>
+    ''' One short message from MIDI in, on the window's thread. It is learnt, shown when TrackMidi
+    ''' is on and, while mapping is on, sent on by the grid's rows that take it (columns: 1 in
+    ''' channel, 2 in number, 3 out channel, 4 out number, 5 on, 9 sysex mode).
+    ''' </summary>
+    Private Sub MidiInShort(ByVal msg As Integer)
+        Dim st As Integer = msg And &HF0
+        Dim ch As Integer = (msg And &HF) + 1
+        Dim d1 As Integer = (msg >> 8) And &HFF
+        Dim d2 As Integer = (msg >> 16) And &HFF
+        Dim g As DataGridView = mMain.DataGridView1
+        Dim row As Integer
+        mMain.partlearn = ch
+        mMain.data1learn = d1
+        If TrackMidi Then mMain.TxtMidi.Text = String.Format("{0:X2} {1:X2} {2:X2}", msg And &HFF, d1, d2) & vbCrLf & mMain.TxtMidi.Text
+        If Not mMain.CheckBox14.Checked Then Exit Sub
+        For row = 1 To 29
+            If CInt(g(1, row).Value) <> ch Then Continue For
+            Dim outCh As Integer = CInt(g(3, row).Value) - 1
+            Dim outNo As Integer = CInt(g(4, row).Value)
+            Dim isOn As Boolean = CInt(g(5, row).Value) > 0
+            Select Case row
+                Case 1
+                    If isOn And (st = &H80 Or st = &H90) Then midiOutShortMsg(hMidiOut, st Or outCh Or d1 << 8 Or d2 << 16)
+                Case 2 To 25
+                    If st = &HB0 And d1 = CInt(g(2, row).Value) Then
+                        If isOn Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
+                        If CInt(g(9, row).Value) > 0 Then
+                            mMain.SysexValue(New DataGridViewCellEventArgs(6, row), d2)
+                            If mMain.CheckBox6.Checked Then mMain.Sysex1() Else mMain.Midilong()
+                        End If
+                    End If
+                Case 26
+                    If isOn And st = &HE0 Then midiOutShortMsg(hMidiOut, &HE0 Or outCh Or d1 << 8 Or d2 << 16)
+                Case 27
+                    If isOn And st = &H90 And d1 = CInt(g(2, row).Value) Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
+                Case 28
+                    If isOn And st = &HD0 Then midiOutShortMsg(hMidiOut, &HD0 Or outCh Or d1 << 8)
+                Case 29
+                    If isOn And st = &HA0 Then midiOutShortMsg(hMidiOut, &HA0 Or outCh Or d1 << 8 Or d2 << 16)
+            End Select
+        Next row
     End Sub
 End Module

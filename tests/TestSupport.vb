@@ -79,6 +79,11 @@ Friend Module TestSupport
         WaitFor(Function() False, ms)
     End Sub
 
+    ''' <summary>Raises a control's event as the user would, by its protected OnX method: Raise(b, "OnMouseDown", args).</summary>
+    Public Sub Raise(control As Object, onMethod As String, args As EventArgs)
+        control.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
     ''' <summary>
     ''' Runs the action, and answers each dialog it opens with the handler, which gets the dialog's
     ''' form. Returns the texts of the message boxes that were shown.
