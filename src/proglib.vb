@@ -371,6 +371,8 @@ Partial Public Class proglib
             "O,18,Init,84,66,42," & vbCrLf &
             "O,19,Init,84,66,43," & vbCrLf &
             "O,20,Init,84,66,44,"
+        ' Every record ends in a comma, so the line breaks go and no field starts with one.
+        toneList = Replace(toneList, vbCrLf, "")
         ' This is 1-based because Mid counts characters from 1.
         Dim pos As Integer = 1
         ' Filling starts at row 1, so row 0 of the grid stays blank and the records land in
