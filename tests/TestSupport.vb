@@ -119,7 +119,7 @@ Friend Module TestSupport
     ''' <summary>Answers an open or save file dialog with the file name.</summary>
     Public Function FileAnswer(fileName As String) As Action(Of Form)
         Return Sub(f)
-                   Dim name = f.Controls.OfType(Of ComboBox).OrderBy(Function(c) c.Top).First()
+                   Dim name = f.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First()
                    name.Text = fileName
                    f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
