@@ -159,34 +159,11 @@ Public Class Progedit
       Dim sysx4 As String = TextBox5.Text
       Dim sysx5 As String = TextBox6.Text
       Dim sysy As String
-      Dim v As Integer
-      Dim w As String = ""
-      Dim chrs() As Char = Me.Text.ToCharArray()
-      For v = 0 To Len(sysx1) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxa = w
-      w = ""
-      For v = 0 To Len(sysx2) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxb = w
-      w = ""
-      For v = 0 To Len(sysx3) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxc = w
-      w = ""
-      For v = 0 To Len(sysx4) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxd = w
-      w = ""
-      For v = 0 To Len(sysx5) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxe = w
-      w = ""
+      sysxa = CInt("&H" & sysx1)
+      sysxb = CInt("&H" & sysx2)
+      sysxc = CInt("&H" & sysx3)
+      sysxd = CInt("&H" & sysx4)
+      sysxe = CInt("&H" & sysx5)
       Dim sysy1 As Integer
       sysy1 = sysxa + sysxb + sysxc + sysxd + sysxe
       Do Until sysy1 <= 128
@@ -194,11 +171,11 @@ Public Class Progedit
       Loop
       sysy1 = 128 - sysy1
       sysy = Hex(sysy1)
-      If Hex(sysy1) = 0 Then
-         sysy = "00"
+      If Len(sysy) = 1 Then
+         sysy = "0" & sysy
       End If
-      ' The message carries the five text boxes' text as typed. The converted values feed only the
-      ' checksum.
+      ' The message carries the five text boxes' text as typed. Their values read as hex feed only
+      ' the checksum.
       sysxz = "F0 41 10 00 00 75 12 " & sysx1 & " " & sysx2 & " " & sysx3 & " " & sysx4 & " " & sysx5 & " " & sysy & " F7"
       TextBox1.Text = sysxz
       FrmMain.Midilong()
@@ -217,49 +194,14 @@ Public Class Progedit
       Dim sysx13 As String = TextBox22.Text
 
       Dim sysy As String
-      Dim v As Integer
-      Dim w As String = ""
-      Dim chrs() As Char = Me.Text.ToCharArray()
-      For v = 0 To Len(sysx6) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxa = w
-      w = ""
-      For v = 0 To Len(sysx7) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxb = w
-      w = ""
-      For v = 0 To Len(sysx8) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxc = w
-      w = ""
-      For v = 0 To Len(sysx9) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxd = w
-      w = ""
-      For v = 0 To Len(sysx10) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxe = w
-      w = ""
-      For v = 0 To Len(sysx11) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxf = w
-      w = ""
-      For v = 0 To Len(sysx12) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxg = w
-      w = ""
-      For v = 0 To Len(sysx13) - 1
-         w = w & Hex(Asc(chrs(v)))
-      Next v
-      sysxh = w
-      w = ""
+      sysxa = CInt("&H" & sysx6)
+      sysxb = CInt("&H" & sysx7)
+      sysxc = CInt("&H" & sysx8)
+      sysxd = CInt("&H" & sysx9)
+      sysxe = CInt("&H" & sysx10)
+      sysxf = CInt("&H" & sysx11)
+      sysxg = CInt("&H" & sysx12)
+      sysxh = CInt("&H" & sysx13)
       Dim sysy1 As Integer
       ' The checksum covers all eight fields, address and size alike, but not the header.
       sysy1 = sysxa + sysxb + sysxc + sysxd + sysxe + sysxf + sysxg + sysxh
@@ -268,8 +210,8 @@ Public Class Progedit
       Loop
       sysy1 = 128 - sysy1
       sysy = Hex(sysy1)
-      If Hex(sysy1) = 0 Then
-         sysy = "00"
+      If Len(sysy) = 1 Then
+         sysy = "0" & sysy
       End If
       ' The 11 at the end of the header marks a data request. The first four fields are the start
       ' address and the last four the size requested, by default 10 00 10 00 and 00 00 01 07.
