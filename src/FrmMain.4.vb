@@ -266,65 +266,7 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
 
             Dim valz As Integer
             valz = NumericUpDown4.Value
-            ' Mode 1 scales the 0-127 knob value over the span max - min, without adding min.
-            ' Example: min 0, max 64, value 127 gives 64 (hex 40).
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 1 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
-                    If Int(((maxv - minv) * valz) / 127) < 16 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
-                    End If
-                End If
-
-            End If
-
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 2 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-
-                    Dim hby As Integer
-                    Dim lby As Integer
-
-
-                    ' Splits the knob value into high and low nibbles. Mode 2 maps the low nibble
-                    ' 0-15 onto min..max. Example: value hex 35, min 0, max 30 gives lby 5, which
-                    ' maps to 10 (hex 0A).
-                    hby = Math.Floor(valz / 16)
-                    lby = valz - (hby * 16)
-
-                    If (Int(minv + ((maxv - minv) * lby) / 15)) > 15 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
-                    Else
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
-                    End If
-                End If
-
-            End If
-
-            If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
-                If DataGridView1(9, e.RowIndex).Value.ToString = 3 Then
-                    maxv = DataGridView1(8, e.RowIndex).Value.ToString
-                    minv = DataGridView1(7, e.RowIndex).Value.ToString
-                    Dim hby As Integer
-                    Dim lby As Integer
-
-
-                    ' Mode 3 uses the high nibble, 0-7 for knob values up to 127.
-                    hby = Math.Floor(valz / 16)
-                    lby = valz - (hby * 16)
-
-                    If (Int(minv + ((maxv - minv) * hby) / 15)) > 15 Then
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
-                    Else
-                        sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
-                    End If
-                End If
-
-
-            End If
+            SysexValue(e, valz)
             ' If no mode applies, sysxz keeps its previous content, and that content is shown and
             ' sent again.
             RichTextBox1.Text = sysxz
@@ -342,6 +284,72 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
 L1:     DataGridView1.Refresh()
     End Sub
 
+
+    ''' <summary>
+    ''' Works out sysxz for the row's sysex cell (column 6) from valz by the row's sysex mode
+    ''' (column 9): a click on the cell with NumericUpDown4's value, the mapper with a controller's.
+    ''' </summary>
+    Friend Sub SysexValue(ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal valz As Integer)
+        ' Mode 1 scales the 0-127 knob value over the span max - min, without adding min.
+        ' Example: min 0, max 64, value 127 gives 64 (hex 40).
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 1 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+                sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
+                If Int(((maxv - minv) * valz) / 127) < 16 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
+                End If
+            End If
+
+        End If
+
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 2 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+
+                Dim hby As Integer
+                Dim lby As Integer
+
+
+                ' Splits the knob value into high and low nibbles. Mode 2 maps the low nibble
+                ' 0-15 onto min..max. Example: value hex 35, min 0, max 30 gives lby 5, which
+                ' maps to 10 (hex 0A).
+                hby = Math.Floor(valz / 16)
+                lby = valz - (hby * 16)
+
+                If (Int(minv + ((maxv - minv) * lby) / 15)) > 15 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
+                Else
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * lby) / 15))) & " F7"
+                End If
+            End If
+
+        End If
+
+        If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
+            If DataGridView1(9, e.RowIndex).Value.ToString = 3 Then
+                maxv = DataGridView1(8, e.RowIndex).Value.ToString
+                minv = DataGridView1(7, e.RowIndex).Value.ToString
+                Dim hby As Integer
+                Dim lby As Integer
+
+
+                ' Mode 3 uses the high nibble, 0-7 for knob values up to 127.
+                hby = Math.Floor(valz / 16)
+                lby = valz - (hby * 16)
+
+                If (Int(minv + ((maxv - minv) * hby) / 7)) > 15 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
+                Else
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & (Hex(Int(minv + ((maxv - minv) * hby) / 7))) & " F7"
+                End If
+            End If
+
+
+        End If
+    End Sub
 
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
 
@@ -475,5 +483,71 @@ L1:     DataGridView1.Refresh()
         Midilong()
     End Sub
 
+    Private Sub Check3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check3.CheckedChanged
+        TrackMidi = Check3.Checked
+    End Sub
+
+    Private Sub Check4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check4.CheckedChanged
+        PassSysex = Check4.Checked
+    End Sub
+
+    ''' <summary>Plays the base note on the chosen channel at the chosen velocity, then releases it.</summary>
+    Private Sub cmdTestTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestTone.Click
+        nn = CInt(TextBox1.Text)
+        MidiSendShort("9" & Hex(TrackBar3.Value) & Hex(nn) & Hex(TrackBar1.Value))
+        Threading.Thread.Sleep(300)
+        MidiSendShort("9" & Hex(TrackBar3.Value) & Hex(nn) & Hex(0))
+    End Sub
+
+    ''' <summary>General MIDI System On.</summary>
+    Private Sub cmdGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGM.Click
+        sysxz = "F0 7E 7F 09 01 F7"
+        Midilong()
+    End Sub
+
+    ''' <summary>
+    ''' Ticking the box starts a capture: the counts start again at 0, millisecond11 is now on the
+    ''' clock the key handlers read, and seqtime has two slots a note for the 19 notes of seqnote.
+    ''' </summary>
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked Then
+            seqnote1 = 0
+            noteonn = 0
+            millisecond11 = (DateTime.Now - New DateTime(1970, 1, 1)).TotalMilliseconds
+            ReDim seqtime(2 * 19)
+        End If
+    End Sub
+
+    Private Sub SysexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysexToolStripMenuItem.Click
+        Progedit.Show()
+    End Sub
+
+    Private Sub ZoneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoneToolStripMenuItem.Click
+        zone.Show()
+    End Sub
+
+    Private Sub ExtZoneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtZoneToolStripMenuItem.Click
+        zonext1.Show()
+    End Sub
+
+    Private Sub SympresToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SympresToolStripMenuItem.Click
+        sympres.Show()
+    End Sub
+
+    Private Sub TremToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TremToolStripMenuItem.Click
+        Trem.Show()
+    End Sub
+
+    Private Sub EffectsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EffectsToolStripMenuItem.Click
+        Effects.Show()
+    End Sub
+
+    Private Sub ProglibToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProglibToolStripMenuItem.Click
+        proglib.Show()
+    End Sub
+
+    Private Sub TonesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TonesToolStripMenuItem.Click
+        Tones.Show()
+    End Sub
 
 End Class
