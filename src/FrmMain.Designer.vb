@@ -731,7 +731,7 @@ Partial Class FrmMain
         '
         Me.DataGridView1.Location = New System.Drawing.Point(690, 48)
         Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(480, 440)
+        Me.DataGridView1.Size = New System.Drawing.Size(440, 440)
         Me.DataGridView1.TabIndex = 68
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -778,7 +778,7 @@ Partial Class FrmMain
         '
         Me.Column7.HeaderText = "Sysex"
         Me.Column7.Name = "Column7"
-        Me.Column7.Width = 120
+        Me.Column7.Width = 80
         '
         'Column8
         '
@@ -882,7 +882,7 @@ Partial Class FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1184, 590)
+        Me.ClientSize = New System.Drawing.Size(1140, 590)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.InCombo)
         Me.Controls.Add(Me.OutCombo)
@@ -979,6 +979,7 @@ Partial Class FrmMain
     Friend WithEvents EffectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ProglibToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TonesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
 
 
     Friend WithEvents Check4 As CheckBox
