@@ -51,7 +51,7 @@ Partial Public Class zonext1
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Label83 As System.Windows.Forms.Label
 
-    Private Sub zonext1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zonext1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBox1.Items.Add("All")
         ComboBox1.Items.Add("Out 1")
         ComboBox1.Items.Add("Out 2")
