@@ -237,7 +237,7 @@ Partial Public Class zonext1
         If ComboBox1.Text = "Out 2" Then
             sysxe = &H2
         End If
-        If ComboBox1.Text = "All" Then
+        If ComboBox1.Text = "USB" Then
             sysxe = &H3
         End If
 
@@ -312,6 +312,7 @@ Partial Public Class zonext1
         If CheckBox16.Checked = False Then
             sysxe = &H0
         End If
+        Progedit.Sysex()
 
     End Sub
 

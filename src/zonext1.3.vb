@@ -227,8 +227,8 @@ Partial Class zonext1
         ' The reply text is read as hex pairs separated by one space, so byte n (counting from 0)
         ' starts at character 3n + 1 for Mid. Position 34 is byte 11, the first data byte. Data
         ' byte k sits at 34 + 3k, so position 46 is data byte 4.
-        TrackBar10.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 34, 2), 16)
-        TrackBar8.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 37, 2), 16)
+        TrackBar8.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 34, 2), 16)
+        TrackBar10.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 37, 2), 16)
         TrackBar7.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 40, 2), 16)
         TrackBar6.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 43, 2), 16)
         TrackBar14.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 46, 2), 16)
@@ -349,9 +349,7 @@ Partial Class zonext1
             CheckBox18.Checked = True
         End If
 
-        ' This byte is stored with an offset of 64, so a raw 64 shows as 0 and a raw 0 shows as
-        ' -64.
-        TrackBar9.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16) - 64
+        TrackBar9.Value = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
         If (Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16)) = 0 Then
             CheckBox25.Checked = False
         End If
