@@ -155,6 +155,7 @@ Partial Class zonext1
         '
         'Button1
         '
+        Me.Button1.BackColor = System.Drawing.SystemColors.Control
         Me.Button1.Location = New System.Drawing.Point(12, 80)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 45)
@@ -164,6 +165,7 @@ Partial Class zonext1
         '
         'Button2
         '
+        Me.Button2.BackColor = System.Drawing.SystemColors.Control
         Me.Button2.Location = New System.Drawing.Point(12, 135)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(120, 30)
@@ -173,6 +175,7 @@ Partial Class zonext1
         '
         'Button3
         '
+        Me.Button3.BackColor = System.Drawing.SystemColors.Control
         Me.Button3.Location = New System.Drawing.Point(12, 175)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(120, 30)
@@ -738,14 +741,14 @@ Partial Class zonext1
         Me.GroupBox2.ForeColor = System.Drawing.SystemColors.ButtonHighlight
         Me.GroupBox2.Location = New System.Drawing.Point(456, 12)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(534, 580)
+        Me.GroupBox2.Size = New System.Drawing.Size(534, 598)
         Me.GroupBox2.TabIndex = 49
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Levels"
         '
         'TrackBar1
         '
-        Me.TrackBar1.Location = New System.Drawing.Point(8, 20)
+        Me.TrackBar1.Location = New System.Drawing.Point(8, 34)
         Me.TrackBar1.Maximum = 127
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(165, 45)
@@ -754,7 +757,7 @@ Partial Class zonext1
         '
         'TrackBar2
         '
-        Me.TrackBar2.Location = New System.Drawing.Point(8, 82)
+        Me.TrackBar2.Location = New System.Drawing.Point(8, 96)
         Me.TrackBar2.Maximum = 127
         Me.TrackBar2.Name = "TrackBar2"
         Me.TrackBar2.Size = New System.Drawing.Size(165, 45)
@@ -763,7 +766,7 @@ Partial Class zonext1
         '
         'TrackBar3
         '
-        Me.TrackBar3.Location = New System.Drawing.Point(8, 144)
+        Me.TrackBar3.Location = New System.Drawing.Point(8, 158)
         Me.TrackBar3.Maximum = 15
         Me.TrackBar3.Name = "TrackBar3"
         Me.TrackBar3.Size = New System.Drawing.Size(165, 45)
@@ -772,7 +775,7 @@ Partial Class zonext1
         '
         'TrackBar4
         '
-        Me.TrackBar4.Location = New System.Drawing.Point(8, 206)
+        Me.TrackBar4.Location = New System.Drawing.Point(8, 220)
         Me.TrackBar4.Maximum = 127
         Me.TrackBar4.Name = "TrackBar4"
         Me.TrackBar4.Size = New System.Drawing.Size(165, 45)
@@ -781,7 +784,7 @@ Partial Class zonext1
         '
         'TrackBar5
         '
-        Me.TrackBar5.Location = New System.Drawing.Point(8, 268)
+        Me.TrackBar5.Location = New System.Drawing.Point(8, 282)
         Me.TrackBar5.Maximum = 127
         Me.TrackBar5.Name = "TrackBar5"
         Me.TrackBar5.Size = New System.Drawing.Size(165, 45)
@@ -792,7 +795,7 @@ Partial Class zonext1
         '
         Me.Label15.AutoSize = True
         Me.Label15.ForeColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.Label15.Location = New System.Drawing.Point(18, 312)
+        Me.Label15.Location = New System.Drawing.Point(18, 268)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(80, 13)
         Me.Label15.TabIndex = 55
@@ -800,7 +803,7 @@ Partial Class zonext1
         '
         'TrackBar6
         '
-        Me.TrackBar6.Location = New System.Drawing.Point(8, 330)
+        Me.TrackBar6.Location = New System.Drawing.Point(8, 344)
         Me.TrackBar6.Maximum = 127
         Me.TrackBar6.Name = "TrackBar6"
         Me.TrackBar6.Size = New System.Drawing.Size(165, 45)
@@ -809,7 +812,7 @@ Partial Class zonext1
         '
         'TrackBar7
         '
-        Me.TrackBar7.Location = New System.Drawing.Point(8, 392)
+        Me.TrackBar7.Location = New System.Drawing.Point(8, 406)
         Me.TrackBar7.Maximum = 127
         Me.TrackBar7.Name = "TrackBar7"
         Me.TrackBar7.Size = New System.Drawing.Size(165, 45)
@@ -818,7 +821,7 @@ Partial Class zonext1
         '
         'TrackBar8
         '
-        Me.TrackBar8.Location = New System.Drawing.Point(8, 454)
+        Me.TrackBar8.Location = New System.Drawing.Point(8, 468)
         Me.TrackBar8.Maximum = 127
         Me.TrackBar8.Name = "TrackBar8"
         Me.TrackBar8.Size = New System.Drawing.Size(165, 45)
@@ -827,7 +830,7 @@ Partial Class zonext1
         '
         'TrackBar9
         '
-        Me.TrackBar9.Location = New System.Drawing.Point(8, 516)
+        Me.TrackBar9.Location = New System.Drawing.Point(8, 530)
         Me.TrackBar9.Maximum = 127
         Me.TrackBar9.Name = "TrackBar9"
         Me.TrackBar9.Size = New System.Drawing.Size(165, 45)
@@ -837,7 +840,7 @@ Partial Class zonext1
         '
         'TrackBar10
         '
-        Me.TrackBar10.Location = New System.Drawing.Point(183, 20)
+        Me.TrackBar10.Location = New System.Drawing.Point(183, 34)
         Me.TrackBar10.Maximum = 127
         Me.TrackBar10.Name = "TrackBar10"
         Me.TrackBar10.Size = New System.Drawing.Size(165, 45)
@@ -846,7 +849,7 @@ Partial Class zonext1
         '
         'TrackBar11
         '
-        Me.TrackBar11.Location = New System.Drawing.Point(183, 82)
+        Me.TrackBar11.Location = New System.Drawing.Point(183, 96)
         Me.TrackBar11.Maximum = 127
         Me.TrackBar11.Name = "TrackBar11"
         Me.TrackBar11.Size = New System.Drawing.Size(165, 45)
@@ -858,7 +861,7 @@ Partial Class zonext1
         '
         Me.Label35.AutoSize = True
         Me.Label35.ForeColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.Label35.Location = New System.Drawing.Point(193, 126)
+        Me.Label35.Location = New System.Drawing.Point(193, 82)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(80, 13)
         Me.Label35.TabIndex = 62
@@ -866,7 +869,7 @@ Partial Class zonext1
         '
         'TrackBar12
         '
-        Me.TrackBar12.Location = New System.Drawing.Point(183, 144)
+        Me.TrackBar12.Location = New System.Drawing.Point(183, 158)
         Me.TrackBar12.Maximum = 127
         Me.TrackBar12.Name = "TrackBar12"
         Me.TrackBar12.Size = New System.Drawing.Size(165, 45)
@@ -878,7 +881,7 @@ Partial Class zonext1
         '
         Me.Label38.AutoSize = True
         Me.Label38.ForeColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.Label38.Location = New System.Drawing.Point(193, 188)
+        Me.Label38.Location = New System.Drawing.Point(193, 144)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(80, 13)
         Me.Label38.TabIndex = 64
@@ -886,7 +889,7 @@ Partial Class zonext1
         '
         'TrackBar13
         '
-        Me.TrackBar13.Location = New System.Drawing.Point(183, 206)
+        Me.TrackBar13.Location = New System.Drawing.Point(183, 220)
         Me.TrackBar13.Maximum = 127
         Me.TrackBar13.Name = "TrackBar13"
         Me.TrackBar13.Size = New System.Drawing.Size(165, 45)
@@ -895,7 +898,7 @@ Partial Class zonext1
         '
         'TrackBar14
         '
-        Me.TrackBar14.Location = New System.Drawing.Point(183, 268)
+        Me.TrackBar14.Location = New System.Drawing.Point(183, 282)
         Me.TrackBar14.Maximum = 127
         Me.TrackBar14.Name = "TrackBar14"
         Me.TrackBar14.Size = New System.Drawing.Size(165, 45)
@@ -905,7 +908,7 @@ Partial Class zonext1
         '
         'TrackBar15
         '
-        Me.TrackBar15.Location = New System.Drawing.Point(183, 330)
+        Me.TrackBar15.Location = New System.Drawing.Point(183, 344)
         Me.TrackBar15.Maximum = 127
         Me.TrackBar15.Name = "TrackBar15"
         Me.TrackBar15.Size = New System.Drawing.Size(165, 45)
@@ -914,7 +917,7 @@ Partial Class zonext1
         '
         'TrackBar16
         '
-        Me.TrackBar16.Location = New System.Drawing.Point(183, 392)
+        Me.TrackBar16.Location = New System.Drawing.Point(183, 406)
         Me.TrackBar16.Maximum = 127
         Me.TrackBar16.Name = "TrackBar16"
         Me.TrackBar16.Size = New System.Drawing.Size(165, 45)
@@ -923,7 +926,7 @@ Partial Class zonext1
         '
         'TrackBar17
         '
-        Me.TrackBar17.Location = New System.Drawing.Point(183, 454)
+        Me.TrackBar17.Location = New System.Drawing.Point(183, 468)
         Me.TrackBar17.Maximum = 127
         Me.TrackBar17.Name = "TrackBar17"
         Me.TrackBar17.Size = New System.Drawing.Size(165, 45)
@@ -932,7 +935,7 @@ Partial Class zonext1
         '
         'TrackBar18
         '
-        Me.TrackBar18.Location = New System.Drawing.Point(183, 516)
+        Me.TrackBar18.Location = New System.Drawing.Point(183, 530)
         Me.TrackBar18.Maximum = 127
         Me.TrackBar18.Name = "TrackBar18"
         Me.TrackBar18.Size = New System.Drawing.Size(165, 45)
@@ -941,7 +944,7 @@ Partial Class zonext1
         '
         'TrackBar19
         '
-        Me.TrackBar19.Location = New System.Drawing.Point(358, 20)
+        Me.TrackBar19.Location = New System.Drawing.Point(358, 34)
         Me.TrackBar19.Maximum = 127
         Me.TrackBar19.Name = "TrackBar19"
         Me.TrackBar19.Size = New System.Drawing.Size(165, 45)
@@ -950,7 +953,7 @@ Partial Class zonext1
         '
         'TrackBar20
         '
-        Me.TrackBar20.Location = New System.Drawing.Point(358, 82)
+        Me.TrackBar20.Location = New System.Drawing.Point(358, 96)
         Me.TrackBar20.Maximum = 127
         Me.TrackBar20.Name = "TrackBar20"
         Me.TrackBar20.Size = New System.Drawing.Size(165, 45)
@@ -959,7 +962,7 @@ Partial Class zonext1
         '
         'TrackBar21
         '
-        Me.TrackBar21.Location = New System.Drawing.Point(358, 144)
+        Me.TrackBar21.Location = New System.Drawing.Point(358, 158)
         Me.TrackBar21.Maximum = 127
         Me.TrackBar21.Name = "TrackBar21"
         Me.TrackBar21.Size = New System.Drawing.Size(165, 45)
@@ -968,7 +971,7 @@ Partial Class zonext1
         '
         'TrackBar22
         '
-        Me.TrackBar22.Location = New System.Drawing.Point(358, 206)
+        Me.TrackBar22.Location = New System.Drawing.Point(358, 220)
         Me.TrackBar22.Maximum = 127
         Me.TrackBar22.Name = "TrackBar22"
         Me.TrackBar22.Size = New System.Drawing.Size(165, 45)
@@ -977,7 +980,7 @@ Partial Class zonext1
         '
         'TrackBar23
         '
-        Me.TrackBar23.Location = New System.Drawing.Point(358, 268)
+        Me.TrackBar23.Location = New System.Drawing.Point(358, 282)
         Me.TrackBar23.Maximum = 127
         Me.TrackBar23.Name = "TrackBar23"
         Me.TrackBar23.Size = New System.Drawing.Size(165, 45)
@@ -986,7 +989,7 @@ Partial Class zonext1
         '
         'TrackBar24
         '
-        Me.TrackBar24.Location = New System.Drawing.Point(358, 330)
+        Me.TrackBar24.Location = New System.Drawing.Point(358, 344)
         Me.TrackBar24.Maximum = 127
         Me.TrackBar24.Name = "TrackBar24"
         Me.TrackBar24.Size = New System.Drawing.Size(165, 45)
@@ -995,7 +998,7 @@ Partial Class zonext1
         '
         'TrackBar25
         '
-        Me.TrackBar25.Location = New System.Drawing.Point(358, 392)
+        Me.TrackBar25.Location = New System.Drawing.Point(358, 406)
         Me.TrackBar25.Maximum = 127
         Me.TrackBar25.Name = "TrackBar25"
         Me.TrackBar25.Size = New System.Drawing.Size(165, 45)
@@ -1004,7 +1007,7 @@ Partial Class zonext1
         '
         'TrackBar26
         '
-        Me.TrackBar26.Location = New System.Drawing.Point(358, 454)
+        Me.TrackBar26.Location = New System.Drawing.Point(358, 468)
         Me.TrackBar26.Maximum = 127
         Me.TrackBar26.Name = "TrackBar26"
         Me.TrackBar26.Size = New System.Drawing.Size(165, 45)
@@ -1013,7 +1016,7 @@ Partial Class zonext1
         '
         'TrackBar27
         '
-        Me.TrackBar27.Location = New System.Drawing.Point(358, 516)
+        Me.TrackBar27.Location = New System.Drawing.Point(358, 530)
         Me.TrackBar27.Maximum = 127
         Me.TrackBar27.Name = "TrackBar27"
         Me.TrackBar27.Size = New System.Drawing.Size(165, 45)
@@ -1025,7 +1028,7 @@ Partial Class zonext1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
-        Me.ClientSize = New System.Drawing.Size(1002, 604)
+        Me.ClientSize = New System.Drawing.Size(1002, 622)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.RichTextBox1)
