@@ -79,6 +79,11 @@ Friend Module TestSupport
         WaitFor(Function() False, ms)
     End Sub
 
+    ''' <summary>Raises a control's event as the user would, by its protected OnX method: Raise(b, "OnMouseDown", args).</summary>
+    Public Sub Raise(control As Object, onMethod As String, args As EventArgs)
+        control.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
     ''' <summary>
     ''' Runs the action, and answers each dialog it opens with the handler, which gets the dialog's
     ''' form. Returns the texts of the message boxes that were shown.
@@ -114,7 +119,7 @@ Friend Module TestSupport
     ''' <summary>Answers an open or save file dialog with the file name.</summary>
     Public Function FileAnswer(fileName As String) As Action(Of Form)
         Return Sub(f)
-                   Dim name = f.Controls.OfType(Of ComboBox).OrderBy(Function(c) c.Top).First()
+                   Dim name = f.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First()
                    name.Text = fileName
                    f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
