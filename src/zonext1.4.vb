@@ -43,9 +43,10 @@ Partial Public Class zonext1
         Dim saveDialog As New SaveFileDialog
         saveDialog.Filter = "txt Files|*.txt"
         If saveDialog.ShowDialog() = DialogResult.OK Then
-            ' The single-argument SaveFile writes Rich Text Format, not plain text, so the .txt
-            ' file holds RTF markup. LoadFile below reads that same format back.
-            RichTextBox1.SaveFile(saveDialog.FileName)
+            ' SaveFile writes Rich Text Format, not plain text, so the .txt file holds RTF markup.
+            ' LoadFile below reads that same format back. The type is named because Mono's
+            ' single-argument SaveFile writes plain text for a .txt name.
+            RichTextBox1.SaveFile(saveDialog.FileName, RichTextBoxStreamType.RichText)
         End If
 
     End Sub
