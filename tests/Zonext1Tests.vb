@@ -52,7 +52,7 @@ Public Class Zonext1Tests
 
     <Fact>
     Public Sub LoadFromTheInstrumentReadsWhatItHolds()
-        Store("10 00 76 00", "05 06 07 08 09 01")
+        Store("10 00 76 00", "05 06 07 08 09 01 00")
         Store("10 00 76 13", "02 05")
         Store("10 00 76 1E", "50")
         Store("10 00 76 4B", "01")
