@@ -14,7 +14,7 @@ Partial Public Class Tones
     ''' 1473 rows added and row 0 stays blank, so the search starts at row 1.
     ''' </summary>
     Private Sub Tones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim toneList() As String = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "Tones.txt"))
+        Dim toneList() As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Tones.txt"))
         DataGridView1.Rows.Add(1473)
         For i = 1 To 1472
             Dim fields() As String = Split(toneList(i - 1), ",")
