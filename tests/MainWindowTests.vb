@@ -34,16 +34,16 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub RequestBringsStoredBytesBackAndShowShowsThem()
-        sysxz = "F0 41 10 00 00 75 12 10 00 00 6B 40 45 F7"
+        sysxz = "F0 41 10 00 00 75 12 11 22 33 00 40 5A F7"
         f.Midilong()
-        ' A reply longer than one input buffer stays one message.
-        sysxz = "F0 41 10 00 00 75 11 10 00 00 6A 00 00 01 48 3D F7"
+        ' A reply longer than one input buffer stays one message; addresses carry in 7 bits.
+        sysxz = "F0 41 10 00 00 75 11 11 22 32 7F 00 00 01 48 53 F7"
         f.Midilong()
         Dim last = InVector(InCount)
         Assert.Equal(200 + 13, last.SyxLength)
         Assert.Equal(&H40, SyxString(last.SyxStart + 12))
         f.CmdShow.PerformClick()
-        Assert.StartsWith("F0 41 10 00 00 75 12 10 00 00 6A 00 40 00 ", f.TxtMidi.Text)
+        Assert.StartsWith("F0 41 10 00 00 75 12 11 22 32 7F 00 40 00 ", f.TxtMidi.Text)
     End Sub
 
     <Fact>

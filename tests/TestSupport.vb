@@ -116,12 +116,14 @@ Friend Module TestSupport
         Return texts
     End Function
 
-    ''' <summary>Answers an open or save file dialog with the file name.</summary>
+    ''' <summary>Answers an open or save file dialog with the file name; Mono's dialog starts on the desktop folder.</summary>
     Public Function FileAnswer(fileName As String) As Action(Of Form)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Return Sub(f)
                    Dim name = f.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First()
                    name.Text = fileName
-                   f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                   Dim ok = f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
+                   f.BeginInvoke(New Action(AddressOf ok.PerformClick))
                End Sub
     End Function
 End Module
