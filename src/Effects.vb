@@ -53,7 +53,7 @@ Partial Public Class Effects
     Friend WithEvents Button1 As Button
     Friend WithEvents RichTextBox1 As RichTextBox
 
-    Private Sub Effects_Load(sender As Object, e As EventArgs)
+    Private Sub Effects_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBox1.Items.Add("Zone 1")
         ComboBox1.Items.Add("Zone 2")
         ComboBox1.Items.Add("Zone 3")

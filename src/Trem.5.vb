@@ -936,5 +936,54 @@ hell:
         MessageBox.Show("Make sure both midi in and out set to RD2000. Make sure you select Zone and Tremolo type First ! Could not load sysex dump", "Done", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' One value a line, as Effects saves them; Button3_Click reads them back by line index.
+        ' ComboBox2 comes first, so on loading the type fills ComboBox3 and ComboBox4 before
+        ' their indexes are set.
+        RichTextBox1.Text = ComboBox2.SelectedIndex & vbNewLine & ComboBox3.SelectedIndex & vbNewLine & ComboBox4.SelectedIndex & vbNewLine & ComboBox5.SelectedIndex & vbNewLine & ComboBox6.SelectedIndex & vbNewLine & CheckBox1.Checked & vbNewLine & CheckBox2.Checked & vbNewLine & CheckBox3.Checked & vbNewLine & CheckBox4.Checked & vbNewLine & CheckBox5.Checked & vbNewLine & TrackBar1.Value & vbNewLine & TrackBar2.Value & vbNewLine & TrackBar3.Value & vbNewLine & TrackBar4.Value & vbNewLine & TrackBar5.Value & vbNewLine & TrackBar6.Value & vbNewLine & TrackBar7.Value & vbNewLine & TrackBar8.Value & vbNewLine & TrackBar9.Value & vbNewLine & TrackBar10.Value & vbNewLine & TrackBar11.Value & vbNewLine & TrackBar12.Value & vbNewLine & TrackBar13.Value & vbNewLine & TrackBar14.Value & vbNewLine & TrackBar15.Value & vbNewLine & TrackBar16.Value & vbNewLine & TrackBar17.Value & vbNewLine
+        Dim saveDialog As New SaveFileDialog
+        saveDialog.Filter = "txt Files|*.txt"
+        If saveDialog.ShowDialog() = DialogResult.OK Then
+            RichTextBox1.SaveFile(saveDialog.FileName)
+        End If
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim openDialog As New OpenFileDialog
+        RichTextBox1.Text = ""
+        openDialog.Filter = "txt Files|*.txt"
+        If openDialog.ShowDialog() = DialogResult.OK Then
+            RichTextBox1.LoadFile(openDialog.FileName)
+        Else
+            Exit Sub
+        End If
+        ComboBox2.SelectedIndex = RichTextBox1.Lines(0)
+        ComboBox3.SelectedIndex = RichTextBox1.Lines(1)
+        ComboBox4.SelectedIndex = RichTextBox1.Lines(2)
+        ComboBox5.SelectedIndex = RichTextBox1.Lines(3)
+        ComboBox6.SelectedIndex = RichTextBox1.Lines(4)
+        CheckBox1.Checked = RichTextBox1.Lines(5)
+        CheckBox2.Checked = RichTextBox1.Lines(6)
+        CheckBox3.Checked = RichTextBox1.Lines(7)
+        CheckBox4.Checked = RichTextBox1.Lines(8)
+        CheckBox5.Checked = RichTextBox1.Lines(9)
+        TrackBar1.Value = RichTextBox1.Lines(10)
+        TrackBar2.Value = RichTextBox1.Lines(11)
+        TrackBar3.Value = RichTextBox1.Lines(12)
+        TrackBar4.Value = RichTextBox1.Lines(13)
+        TrackBar5.Value = RichTextBox1.Lines(14)
+        TrackBar6.Value = RichTextBox1.Lines(15)
+        TrackBar7.Value = RichTextBox1.Lines(16)
+        TrackBar8.Value = RichTextBox1.Lines(17)
+        TrackBar9.Value = RichTextBox1.Lines(18)
+        TrackBar10.Value = RichTextBox1.Lines(19)
+        TrackBar11.Value = RichTextBox1.Lines(20)
+        TrackBar12.Value = RichTextBox1.Lines(21)
+        TrackBar13.Value = RichTextBox1.Lines(22)
+        TrackBar14.Value = RichTextBox1.Lines(23)
+        TrackBar15.Value = RichTextBox1.Lines(24)
+        TrackBar16.Value = RichTextBox1.Lines(25)
+        TrackBar17.Value = RichTextBox1.Lines(26)
+    End Sub
 
 End Class

@@ -41,7 +41,7 @@ Partial Public Class Trem
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
 
-    Private Sub Trem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Trem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBox1.Items.Add("Zone 1")
         ComboBox1.Items.Add("Zone 2")
         ComboBox1.Items.Add("Zone 3")
@@ -90,6 +90,28 @@ Partial Public Class Trem
             FrmMain.TrackBar3.Value = 3
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' ComboBox3 and ComboBox4 mean other things for each type, so their lists follow the type:
+    ''' the texts their handlers compare, or numbered items where a handler sends the index.
+    ''' </summary>
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+        ComboBox3.Items.Clear()
+        ComboBox4.Items.Clear()
+        If ComboBox2.Text = "Normal" Or ComboBox2.Text = "A Piano" Then
+            ComboBox3.Items.AddRange(New Object() {"Triangle", "Square", "Sine", "Saw1", "Saw2", "Trapez"})
+        End If
+        If ComboBox2.Text = "E Piano" Then
+            ComboBox3.Items.AddRange(New Object() {"Old Case Mono", "Old Case Stereo", "New Case", "Dyno", "Wurly"})
+            ComboBox4.Items.AddRange(New Object() {"Line", "Old", "New", "Wurly", "Twin"})
+        End If
+        If ComboBox2.Text = "Guitar Amp" Then
+            For i As Integer = 0 To 15
+                ComboBox3.Items.Add(CStr(i))
+                ComboBox4.Items.Add(CStr(i))
+            Next
+        End If
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
