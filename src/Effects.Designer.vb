@@ -116,21 +116,23 @@ Partial Class Effects
         '
         'Button3
         '
+        Me.Button3.BackColor = System.Drawing.SystemColors.ButtonFace
         Me.Button3.Location = New System.Drawing.Point(400, 10)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(90, 23)
         Me.Button3.TabIndex = 3
         Me.Button3.Text = "Save Settings"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.Button3.UseVisualStyleBackColor = False
         '
         'Button1
         '
+        Me.Button1.BackColor = System.Drawing.SystemColors.ButtonFace
         Me.Button1.Location = New System.Drawing.Point(496, 10)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(90, 23)
         Me.Button1.TabIndex = 4
         Me.Button1.Text = "Load Settings"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.UseVisualStyleBackColor = False
         '
         'GroupBox1
         '

@@ -112,37 +112,40 @@ Partial Class Trem
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(380, 10)
+        Me.Button1.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.Button1.Location = New System.Drawing.Point(370, 10)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(110, 23)
+        Me.Button1.Size = New System.Drawing.Size(124, 23)
         Me.Button1.TabIndex = 3
         Me.Button1.Text = "Load from Instrument"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.UseVisualStyleBackColor = False
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(496, 10)
+        Me.Button2.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.Button2.Location = New System.Drawing.Point(500, 10)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(90, 23)
         Me.Button2.TabIndex = 4
         Me.Button2.Text = "Save Settings"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Button2.UseVisualStyleBackColor = False
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(592, 10)
+        Me.Button3.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.Button3.Location = New System.Drawing.Point(596, 10)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(90, 23)
         Me.Button3.TabIndex = 5
         Me.Button3.Text = "Load Settings"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.Button3.UseVisualStyleBackColor = False
         '
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.TextBox1)
         Me.GroupBox1.Controls.Add(Me.TextBox2)
         Me.GroupBox1.ForeColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.GroupBox1.Location = New System.Drawing.Point(586, 40)
+        Me.GroupBox1.Location = New System.Drawing.Point(590, 40)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(96, 46)
         Me.GroupBox1.TabIndex = 6
