@@ -238,9 +238,10 @@ Partial Public Class Effects
         Dim saveDialog As New SaveFileDialog
         saveDialog.Filter = "txt Files|*.txt"
         If saveDialog.ShowDialog() = DialogResult.OK Then
-            ' SaveFile without a type writes rich text format, not plain text, whatever the
-            ' extension; LoadFile without a type expects that same format.
-            RichTextBox1.SaveFile(saveDialog.FileName)
+            ' SaveFile writes rich text format, not plain text, and LoadFile without a type expects
+            ' that same format. The type is named because Mono's single-argument SaveFile writes
+            ' plain text for a .txt name.
+            RichTextBox1.SaveFile(saveDialog.FileName, RichTextBoxStreamType.RichText)
         End If
 
     End Sub

@@ -944,7 +944,7 @@ hell:
         Dim saveDialog As New SaveFileDialog
         saveDialog.Filter = "txt Files|*.txt"
         If saveDialog.ShowDialog() = DialogResult.OK Then
-            RichTextBox1.SaveFile(saveDialog.FileName)
+            RichTextBox1.SaveFile(saveDialog.FileName, RichTextBoxStreamType.RichText)
         End If
     End Sub
 
