@@ -157,12 +157,12 @@ static void instrument(const unsigned char *b, int n) {
     }
 }
 
-/* Reads WINMM_STUB_IN (a file or a FIFO) from its end, for good once started; lines that come while
+/* Reads WINMM_STUB_IN (a file or a FIFO) for good once input is first started; lines that come while
  * input is stopped are dropped. */
 static void *reader(void *arg) {
     const char *name = getenv("WINMM_STUB_IN");
     char line[4096];
-    int fd = -1, len = 0;
+    int fd = -1, len = 0, missing = 0;
     off_t pos = 0;
     struct stat st;
     (void)arg;
@@ -171,8 +171,9 @@ static void *reader(void *arg) {
         ssize_t r;
         if (fd < 0) {
             fd = open(name, O_RDONLY | O_NONBLOCK);
-            if (fd >= 0 && fstat(fd, &st) == 0 && S_ISREG(st.st_mode)) pos = lseek(fd, 0, SEEK_END);
-            if (fd < 0) { usleep(10000); continue; }
+            if (fd < 0) { missing = 1; usleep(10000); continue; }
+            /* A file that was there at the start is read from its end, a new one from its start. */
+            if (!missing && fstat(fd, &st) == 0 && S_ISREG(st.st_mode)) pos = lseek(fd, 0, SEEK_END);
         }
         if (fstat(fd, &st) == 0 && S_ISREG(st.st_mode) && st.st_size < pos) pos = lseek(fd, 0, SEEK_SET);
         r = read(fd, &c, 1);
