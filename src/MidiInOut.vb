@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' The MIDI layer: winmm.dll's MIDI in and out ports, the input buffers that collect sysex replies

@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>The main window's jobs: keyboard, messages, capture, the grid's tools and the menu.</summary>
 Public Class MainJobsTests
     Implements IDisposable

@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>The started main window, its ports and the MIDI layer against the stand-in.</summary>
 Public Class MainWindowTests
     Implements IDisposable

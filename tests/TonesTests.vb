@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>The tone list window against the stand-in, opened beside the started main window.</summary>
 Public Class TonesTests
     Implements IDisposable
