@@ -21,7 +21,6 @@ Public Class MapperTests
             Play(line)
         Next
         Assert.True(WaitFor(Function() f.partlearn = Convert.ToInt32(last.Substring(1, 1), 16) + 1 AndAlso f.data1learn = Convert.ToInt32(last.Substring(3, 2), 16)))
-        Idle(100)
     End Sub
 
     <Fact>

@@ -74,11 +74,6 @@ Friend Module TestSupport
         Return True
     End Function
 
-    ''' <summary>Lets the window work for a while, for tests that check that nothing happens.</summary>
-    Public Sub Idle(ms As Integer)
-        WaitFor(Function() False, ms)
-    End Sub
-
     ''' <summary>Raises a control's event as the user would, by its protected OnX method: Raise(b, "OnMouseDown", args).</summary>
     Public Sub Raise(control As Object, onMethod As String, args As EventArgs)
         control.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
