@@ -132,6 +132,9 @@ lab1:
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Address 10 00 00 00, size 00 00 00 10: the sum is 32, so the checksum is 96, sent as 60.
         sysxz = "F0 41 10 00 00 75 11 10 00 00 00 00 00 00 10 60 F7"
+        ' The input buffer starts again, so CmdShow shows this reply alone.
+        InCount = 0
+        SyxCount = 0
         FrmMain.Midilong()
         FrmMain.CmdShow.PerformClick()
 

@@ -49,18 +49,21 @@ Public Class ProglibTests
         Dim clicks = 0
         AddHandler p.Button3.Click, Sub()
                                         clicks += 1
-                                        If clicks = 3 Then p.CheckBox3.Checked = True
+                                        If clicks = 30 Then p.CheckBox3.Checked = True
                                     End Sub
         Dim texts = WithDialogs(Sub() p.Button9.PerformClick())
         Dim rq = "F0 41 10 00 00 75 11 10 00 00 00 00 00 00 10 60 F7"
-        Assert.Equal({"B2 00 54", "B2 20 40", "C2 00", rq, "B2 00 54", "B2 20 40", "C2 01", rq, "B2 00 54", "B2 20 40", "C2 02", rq}, Sent())
-        Assert.Equal("A 01 " & name & " A 02 " & name & " A 03 " & name & " ", p.RichTextBox1.Text)
+        Dim reads = Enumerable.Range(0, 30)
+        Assert.Equal(reads.SelectMany(Function(a) {"B2 00 54", "B2 20 40", "C2 " & Hex(a).PadLeft(2, "0"c), rq}), Sent())
+        Assert.Equal(String.Concat(reads.Select(Function(a) If(a < 20, "A ", "B ") & (a Mod 20 + 1).ToString("00") & " " & name & " ")), p.RichTextBox1.Text)
         Assert.Equal(name, p.TextBox5.Text)
         Assert.StartsWith("Unable to Load All Banks Programs List!", Assert.Single(texts))
         Assert.Equal("Load All Programs From RD2000", p.Button9.Text)
+        ' Each read sees its own reply alone: 29 bytes in one message.
+        Assert.StartsWith("Total MIDI Messages:  1     Total Sysex Bytes:  29" & vbCrLf, f.TextBox2.Text)
 
         ' CheckBox1 sends on channel 16 whatever the main window's channel.
-        clicks = 2
+        clicks = 29
         p.CheckBox1.Checked = True
         ClearSent()
         WithDialogs(Sub() p.Button9.PerformClick())
