@@ -61,167 +61,52 @@ Partial Public Class Effects
     ' TrackBar12 to TrackBar20 take, in order, the nine places after 47 that no other control
     ' uses: 51, 55, 59, 63, 67, 75, 79, 83 and 91.
     Private Sub TrackBar12_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar12.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 51
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar12.Value / 16)
-            sysxh = TrackBar12.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar12, 51)
     End Sub
 
     Private Sub TrackBar13_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar13.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 55
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar13.Value / 16)
-            sysxh = TrackBar13.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar13, 55)
     End Sub
 
     Private Sub TrackBar14_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar14.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 59
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar14.Value / 16)
-            sysxh = TrackBar14.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar14, 59)
     End Sub
 
     Private Sub TrackBar15_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar15.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 63
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar15.Value / 16)
-            sysxh = TrackBar15.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar15, 63)
     End Sub
 
     Private Sub TrackBar16_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar16.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 67
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar16.Value / 16)
-            sysxh = TrackBar16.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar16, 67)
     End Sub
 
     Private Sub TrackBar17_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar17.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 75
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar17.Value / 16)
-            sysxh = TrackBar17.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar17, 75)
     End Sub
 
     Private Sub TrackBar18_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar18.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 79
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar18.Value / 16)
-            sysxh = TrackBar18.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar18, 79)
     End Sub
 
     Private Sub TrackBar19_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar19.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 83
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar19.Value / 16)
-            sysxh = TrackBar19.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar19, 83)
     End Sub
 
     Private Sub TrackBar20_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar20.Scroll
+        SendStep(TrackBar20, 91)
+    End Sub
+
+    ''' <summary>Sends a Slicer or Step Filter slider's value to its address, as TrackBar21 does.</summary>
+    Private Sub SendStep(ByVal bar As TrackBar, ByVal address As Integer)
         If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
             sysxa = 16
             sysxb = 0
             sysxc = sysxc1
-            sysxd = 91
+            sysxd = address
             sysxe = 8
             sysxf = 0
-            sysxg = Int(TrackBar20.Value / 16)
-            sysxh = TrackBar20.Value
+            sysxg = Int(bar.Value / 16)
+            sysxh = bar.Value
             While sysxh > 15
                 sysxh = sysxh - 16
             End While
