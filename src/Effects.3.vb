@@ -167,9 +167,8 @@ Partial Public Class Effects
             TextBox1.Text = sysxg : TextBox2.Text = sysxh : Progedit.Sysex3()
         End If
 
-        ' Unlike the first slider, 9 D-Comp is matched on its own here, and its address is 19
-        ' rather than 11.
-        If ComboBox2.Text = "9 D-Comp" Then
+        ' Unlike the first slider, the address of 9 D-Comp and 10 T-Scream is 19 rather than 11.
+        If ComboBox2.Text = "9 D-Comp" Or ComboBox2.Text = "10 T-Scream" Then
             sysxa = 16 : sysxb = 0 : sysxc = sysxc1 : sysxd = 19 : sysxe = 8 : sysxf = 0
             sysxg = Int(TrackBar4.Value / 16) : sysxh = TrackBar4.Value : Do Until sysxh < 16 : sysxh = sysxh - 16 : Loop
             TextBox1.Text = sysxg : TextBox2.Text = sysxh : Progedit.Sysex3()

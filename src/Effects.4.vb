@@ -270,6 +270,7 @@ Partial Public Class Effects
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         Progedit.TextBox1.Text = ""
+        sysxd = 0
         'EFFECT 10 Slicer Key Sync
         If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
             sysxa = 16
@@ -351,6 +352,8 @@ Partial Public Class Effects
                 sysxh = 1
             End If
         End If
+        ' Every block sets sysxd; an effect that none names has no switch, and nothing is sent.
+        If sysxd = 0 Then Exit Sub
         TextBox1.Text = sysxg
         TextBox2.Text = sysxh
         Call Progedit.Sysex3()

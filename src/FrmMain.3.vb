@@ -402,8 +402,9 @@ Partial Friend Class FrmMain
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        ' Clipboard.SetText throws ArgumentNullException when the log is empty.
-        Clipboard.SetText(TxtMidi.Text, TextDataFormat.Text)
+        ' Clipboard.SetText throws ArgumentNullException when the log is empty, so an empty log is
+        ' not copied.
+        If TxtMidi.Text <> "" Then Clipboard.SetText(TxtMidi.Text, TextDataFormat.Text)
     End Sub
 
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click

@@ -62,6 +62,8 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
         j = 1
         If OpenTxt.ShowDialog = DialogResult.OK Then
             RichTextBox1.LoadFile(OpenTxt.FileName)
+        Else
+            Exit Sub
         End If
 
         ' All data rows are cleared first because the parser below appends to cells character by
@@ -81,17 +83,17 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
         j = 1
         Do Until count > Len(RichTextBox1.Text)
             If Mid(RichTextBox1.Text, count, 1) = "," Then
-                ' A run of commas counts as one separator, so an empty field takes no column.
+                ' Each comma ends one field, so an empty field leaves its cell empty.
                 Do While Mid(RichTextBox1.Text, count, 1) = ","
                     count += 1
-                Loop
-                i += 1
+                    i += 1
 
-                ' Ten fields fill one row, and parsing stops after row 29.
-                If i = 10 Then
-                    i = 0
-                    j += 1
-                End If
+                    ' Ten fields fill one row, and parsing stops after row 29.
+                    If i = 10 Then
+                        i = 0
+                        j += 1
+                    End If
+                Loop
 
                 If j > 29 Then
                     Exit Do
@@ -107,10 +109,10 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
         Do Until j > 29
             i = 0
             Do Until i > 5
-                If CInt(DataGridView1(5, j).Value.ToString) > 0 Then
+                If Val(DataGridView1(5, j).Value.ToString) > 0 Then
                     DataGridView1(i, j).Style.BackColor = Color.GreenYellow
                 End If
-                If CInt(DataGridView1(5, j).Value.ToString) = 0 Then
+                If Val(DataGridView1(5, j).Value.ToString) = 0 Then
                     DataGridView1(i, j).Style.BackColor = Color.LightPink
                 End If
                 i += 1
@@ -123,10 +125,10 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
         Do Until j > 25
             i = 6
             Do Until i > 9
-                If CInt(DataGridView1(9, j).Value.ToString) > 0 Then
+                If Val(DataGridView1(9, j).Value.ToString) > 0 Then
                     DataGridView1(i, j).Style.BackColor = Color.GreenYellow
                 End If
-                If CInt(DataGridView1(9, j).Value.ToString) = 0 Then
+                If Val(DataGridView1(9, j).Value.ToString) = 0 Then
                     DataGridView1(i, j).Style.BackColor = Color.LightPink
                 End If
                 i += 1
@@ -266,9 +268,10 @@ L0:     MsgBox("Previously saved Midi In or Out port not present, select midi in
 
             Dim valz As Integer
             valz = NumericUpDown4.Value
+            sysxz = ""
             SysexValue(e, valz)
-            ' If no mode applies, sysxz keeps its previous content, and that content is shown and
-            ' sent again.
+            ' If no mode applies, sysxz stays empty, and nothing is shown or sent.
+            If sysxz = "" Then GoTo L1
             RichTextBox1.Text = sysxz
 
             ' With the checksum option on, Sysex1 adds the checksum and then sends the message
@@ -290,15 +293,15 @@ L1:     DataGridView1.Refresh()
     ''' (column 9): a click on the cell with NumericUpDown4's value, the mapper with a controller's.
     ''' </summary>
     Friend Sub SysexValue(ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal valz As Integer)
-        ' Mode 1 scales the 0-127 knob value over the span max - min, without adding min.
+        ' Mode 1 scales the 0-127 knob value over the span max - min, from min.
         ' Example: min 0, max 64, value 127 gives 64 (hex 40).
         If e.ColumnIndex = 6 And e.RowIndex > 1 And e.RowIndex < 26 Then
             If DataGridView1(9, e.RowIndex).Value.ToString = 1 Then
                 maxv = DataGridView1(8, e.RowIndex).Value.ToString
                 minv = DataGridView1(7, e.RowIndex).Value.ToString
-                sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
-                If Int(((maxv - minv) * valz) / 127) < 16 Then
-                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(((maxv - minv) * valz) / 127)) & " F7"
+                sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & Hex(Int(minv + ((maxv - minv) * valz) / 127)) & " F7"
+                If Int(minv + ((maxv - minv) * valz) / 127) < 16 Then
+                    sysxz = DataGridView1(6, e.RowIndex).Value.ToString & " " & "0" & Hex(Int(minv + ((maxv - minv) * valz) / 127)) & " F7"
                 End If
             End If
 
@@ -439,10 +442,10 @@ L1:     DataGridView1.Refresh()
             i -= 128
         Loop
 
-        i = 128 - i
+        i = (128 - i) Mod 128
         strx = Hex(i)
-        ' A sum that is a multiple of 128 reduces to 128, so the checksum becomes 0. It is written
-        ' as "00" so every byte stays two digits.
+        ' A sum that is a multiple of 128 reduces to 128 (or stays 0), so the checksum becomes 0.
+        ' It is written as "00" so every byte stays two digits.
         If i = 0 Then
             strx = "00"
         End If

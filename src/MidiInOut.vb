@@ -267,17 +267,17 @@ Module MidiInOut
         If TrackMidi Then mMain.TxtMidi.Text = String.Format("{0:X2} {1:X2} {2:X2}", msg And &HFF, d1, d2) & vbCrLf & mMain.TxtMidi.Text
         If Not mMain.CheckBox14.Checked Then Exit Sub
         For row = 1 To 29
-            If CInt(g(1, row).Value) <> ch Then Continue For
-            Dim outCh As Integer = CInt(g(3, row).Value) - 1
-            Dim outNo As Integer = CInt(g(4, row).Value)
-            Dim isOn As Boolean = CInt(g(5, row).Value) > 0
+            If Val(g(1, row).Value) <> ch Then Continue For
+            Dim outCh As Integer = Val(g(3, row).Value) - 1
+            Dim outNo As Integer = Val(g(4, row).Value)
+            Dim isOn As Boolean = Val(g(5, row).Value) > 0
             Select Case row
                 Case 1
                     If isOn And (st = &H80 Or st = &H90) Then midiOutShortMsg(hMidiOut, st Or outCh Or d1 << 8 Or d2 << 16)
                 Case 2 To 25
-                    If st = &HB0 And d1 = CInt(g(2, row).Value) Then
+                    If st = &HB0 And d1 = Val(g(2, row).Value) Then
                         If isOn Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
-                        If CInt(g(9, row).Value) > 0 Then
+                        If Val(g(9, row).Value) > 0 Then
                             mMain.SysexValue(New DataGridViewCellEventArgs(6, row), d2)
                             If mMain.CheckBox6.Checked Then mMain.Sysex1() Else mMain.Midilong()
                         End If
@@ -285,7 +285,7 @@ Module MidiInOut
                 Case 26
                     If isOn And st = &HE0 Then midiOutShortMsg(hMidiOut, &HE0 Or outCh Or d1 << 8 Or d2 << 16)
                 Case 27
-                    If isOn And st = &H90 And d1 = CInt(g(2, row).Value) Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
+                    If isOn And st = &H90 And d1 = Val(g(2, row).Value) Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
                 Case 28
                     If isOn And st = &HD0 Then midiOutShortMsg(hMidiOut, &HD0 Or outCh Or d1 << 8)
                 Case 29

@@ -18,9 +18,9 @@ Public Class Progedit
       Do Until sysy <= 128
          sysy = sysy - 128
       Loop
-      sysy = 128 - sysy
+      sysy = (128 - sysy) Mod 128
       sysx = Hex(sysy)
-      ' A sum of exactly 128 leaves 0, which is written as "00".
+      ' A sum of exactly 128, or of 0, leaves 0, which is written as "00".
       If sysy = 0 Then
          sysx = "00"
       End If
@@ -61,7 +61,7 @@ Public Class Progedit
       Do Until sysy <= 128
          sysy = sysy - 128
       Loop
-      sysy = 128 - sysy
+      sysy = (128 - sysy) Mod 128
       sysx = Hex(sysy)
       If sysy = 0 Then
          sysx = "00"
@@ -94,7 +94,7 @@ Public Class Progedit
       Do Until sysy <= 128
          sysy = sysy - 128
       Loop
-      sysy = 128 - sysy
+      sysy = (128 - sysy) Mod 128
       sysx = Hex(sysy)
       If sysy = 0 Then
          sysx = "00"
@@ -125,7 +125,7 @@ Public Class Progedit
       Do Until sysy <= 128
          sysy = sysy - 128
       Loop
-      sysy = 128 - sysy
+      sysy = (128 - sysy) Mod 128
       sysx = Hex(sysy)
       If sysy = 0 Then
          sysx = "00"
@@ -169,7 +169,7 @@ Public Class Progedit
       Do Until sysy1 <= 128
          sysy1 = sysy1 - 128
       Loop
-      sysy1 = 128 - sysy1
+      sysy1 = (128 - sysy1) Mod 128
       sysy = Hex(sysy1)
       If Len(sysy) = 1 Then
          sysy = "0" & sysy
@@ -208,7 +208,7 @@ Public Class Progedit
       Do Until sysy1 <= 128
          sysy1 = sysy1 - 128
       Loop
-      sysy1 = 128 - sysy1
+      sysy1 = (128 - sysy1) Mod 128
       sysy = Hex(sysy1)
       If Len(sysy) = 1 Then
          sysy = "0" & sysy

@@ -163,9 +163,9 @@ Partial Public Class Tones
         TextBox3.Text = t4 & "  " & t5 & "  " & t6
 
         For i = 1 To 1472
-            If DataGridView1.Item(4, i).Value.ToString.ToLower.Contains(t4.ToLower) = True Then
-                If DataGridView1.Item(5, i).Value.ToString.ToLower.Contains(t5.ToLower) = True Then
-                    If DataGridView1.Item(6, i).Value.ToString.ToLower.Contains(t6.ToLower) = True Then
+            If DataGridView1.Item(4, i).Value.ToString.ToLower = t4.ToLower Then
+                If DataGridView1.Item(5, i).Value.ToString.ToLower = t5.ToLower Then
+                    If DataGridView1.Item(6, i).Value.ToString.ToLower = t6.ToLower Then
 
                         For ii = 0 To 6
                             DataGridView1.Item(ii, i).Style.BackColor = Color.Yellow

@@ -367,13 +367,13 @@ Partial Public Class Trem
             Loop
         End If
 
-        ' These three lines run whatever the type is. For E Piano, Guitar Amp, Rotary and Rotary 2
-        ' this is the only place the digits are shown and Sysex3 is called. For MKS 20, Normal and
-        ' A Piano Sysex3 was already called inside the branch, so it is called a second time here
-        ' with the same fields.
-        TextBox1.Text = sysxg
-        TextBox2.Text = sysxh
-        Progedit.Sysex3()
+        ' For E Piano, Guitar Amp, Rotary and Rotary 2 this is the only place the digits are shown
+        ' and Sysex3 is called. MKS 20, Normal and A Piano called it inside their branch.
+        If ComboBox2.Text = "E Piano" Or ComboBox2.Text = "Guitar Amp" Or ComboBox2.Text = "Rotary" Or ComboBox2.Text = "Rotary 2" Then
+            TextBox1.Text = sysxg
+            TextBox2.Text = sysxh
+            Progedit.Sysex3()
+        End If
     End Sub
 
     ''' <summary>

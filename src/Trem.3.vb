@@ -303,8 +303,7 @@ Partial Public Class Trem
             TextBox1.Text = sysxg
             TextBox2.Text = sysxh
             Progedit.Sysex3()
-            ' This label shows the second slider's value, not this slider's.
-            Label16.Text = "Level " & TrackBar5.Value
+            Label16.Text = "Level " & TrackBar6.Value
         End If
         If ComboBox2.Text = "A Piano" Then
             sysxa = &H10

@@ -31,7 +31,9 @@ Partial Public Class proglib
         If CheckBox1.Checked = True Then b = 15 Else b = FrmMain.TrackBar3.Value
         For a = 0 To 299
             ' CheckBox3 is cleared at the start, so it stops only the current run. Stopping jumps
-            ' to lab1 and shows the same error message as a failure.
+            ' to lab1 and shows the same error message as a failure. DoEvents lets the user tick
+            ' it and the progress text repaint.
+            Application.DoEvents()
             If CheckBox3.Checked = True Then GoTo lab1
             ' There are 300 presets, so a/3 is the percentage; a=150 shows 50.
             Button9.Text = Int(a / 3) & " % Complete"
@@ -150,11 +152,11 @@ lab1:
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        ' The list is cleared before the dialog opens, so cancelling leaves it empty.
-        RichTextBox1.Text = ""
+        ' The list is cleared only when a file is chosen, so cancelling leaves it as it was.
         Dim openFileDialog1 As New OpenFileDialog()
         openFileDialog1.Filter = "txt Files|*.txt"
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            RichTextBox1.Text = ""
             RichTextBox1.LoadFile(openFileDialog1.FileName, RichTextBoxStreamType.PlainText)
 
 

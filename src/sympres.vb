@@ -173,7 +173,7 @@ Public Class sympres
         sysxa = &H10
         sysxb = &H0
         sysxc = &H0
-        sysxd = &H78
+        sysxd = &H7A
         If CheckBox3.Checked = True Then
             sysxe = 1
         End If

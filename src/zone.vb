@@ -56,6 +56,7 @@ Public Class zone
     ''' boxes by address, not by name.
     ''' </summary>
     Private Sub CheckBox8_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox8.CheckedChanged
+        If Not IsHandleCreated Then Exit Sub
         RD2000.Progedit.TextBox1.Text = ""
         sysxa = 16
         sysxb = 0
@@ -67,6 +68,7 @@ Public Class zone
     End Sub
 
     Private Sub CheckBox7_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox7.CheckedChanged
+        If Not IsHandleCreated Then Exit Sub
         RD2000.Progedit.TextBox1.Text = ""
         sysxa = 16
         sysxb = 0
@@ -78,6 +80,7 @@ Public Class zone
     End Sub
 
     Private Sub CheckBox6_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox6.CheckedChanged
+        If Not IsHandleCreated Then Exit Sub
         RD2000.Progedit.TextBox1.Text = ""
         sysxa = 16
         sysxb = 0
@@ -90,9 +93,10 @@ Public Class zone
 
     ''' <summary>
     ''' Zones 5 to 8 start checked in the designer, so their handlers also run while the form is
-    ''' being built.
+    ''' being built, before its handle exists; they send nothing then.
     ''' </summary>
     Private Sub CheckBox5_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox5.CheckedChanged
+        If Not IsHandleCreated Then Exit Sub
         RD2000.Progedit.TextBox1.Text = ""
         sysxa = 16
         sysxb = 0

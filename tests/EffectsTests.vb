@@ -33,6 +33,11 @@ Public Class EffectsTests
         w.ComboBox2.Text = "25 Slicer"
         w.CheckBox2.Checked = True
         Assert.Equal({"F0 41 10 00 00 75 12 10 00 10 47 08 00 00 01 10 F7"}, Sent())
+        ' An effect that no block names has no switch: nothing goes out.
+        ClearSent()
+        w.ComboBox2.Text = "1 CE-1"
+        w.CheckBox2.Checked = False
+        Assert.Empty(Sent())
     End Sub
 
     <Fact>
@@ -42,6 +47,11 @@ Public Class EffectsTests
         Assert.Equal({"F0 41 10 00 00 75 12 10 00 10 0F 08 00 06 04 3F F7"}, Sent())
         Assert.Equal("6", w.TextBox1.Text)
         Assert.Equal("4", w.TextBox2.Text)
+        ' T-Scream shares D-Comp's place on the fourth slider.
+        ClearSent()
+        w.ComboBox2.Text = "10 T-Scream"
+        Scroll(w.TrackBar4, 100)
+        Assert.Equal({"F0 41 10 00 00 75 12 10 00 10 13 08 00 06 04 3B F7"}, Sent())
     End Sub
 
     <Fact>

@@ -67,6 +67,9 @@ Public Class MainJobsTests
 
     <Fact>
     Public Sub CopyLogPutsTheLogOnTheClipboard()
+        ' An empty log copies nothing.
+        f.TxtMidi.Text = ""
+        f.Button28.PerformClick()
         f.TxtMidi.Text = "F0 41 F7"
         f.Button28.PerformClick()
         Assert.Equal("F0 41 F7", Clipboard.GetText())
@@ -76,6 +79,9 @@ Public Class MainJobsTests
     Public Sub MapSavedAndLoadedBack()
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         f.DataGridView1(4, 2).Value = "099"
+        ' Blank cells, a flag among them, keep their places.
+        f.DataGridView1(2, 4).Value = ""
+        f.DataGridView1(5, 6).Value = ""
         WithDialogs(Sub() f.Button30.PerformClick(), FileAnswer(file))
         f.DataGridView1(4, 2).Value = "001"
         f.DataGridView1(5, 3).Value = "001"
@@ -83,7 +89,13 @@ Public Class MainJobsTests
         Assert.Equal("099", f.DataGridView1(4, 2).Value)
         Assert.Equal("000", f.DataGridView1(5, 3).Value)
         Assert.Equal(Color.LightPink, f.DataGridView1(0, 3).Style.BackColor)
+        Assert.Equal("", f.DataGridView1(2, 4).Value)
+        Assert.Equal(Color.LightPink, f.DataGridView1(0, 6).Style.BackColor)
         Assert.Equal("Polyphonic After Touch", f.DataGridView1(0, 29).Value.ToString.Trim())
+        ' A cancelled dialog leaves the grid as it is.
+        f.DataGridView1(4, 2).Value = "001"
+        WithDialogs(Sub() f.Button34.PerformClick())
+        Assert.Equal("001", f.DataGridView1(4, 2).Value)
     End Sub
 
     <Fact>
@@ -114,13 +126,15 @@ Public Class MainJobsTests
     <Fact>
     Public Sub SysexCellClickSendsWithAndWithoutChecksum()
         f.DataGridView1(6, 2).Value = "F0 41 10 00 00 75 12 10 00 00 6B"
-        f.DataGridView1(8, 2).Value = "064"
+        ' Mode 1 spreads the value over min..max: 127 gives the max, 80 (hex 50).
+        f.DataGridView1(7, 2).Value = "016"
+        f.DataGridView1(8, 2).Value = "080"
         f.DataGridView1(9, 2).Value = "001"
         f.NumericUpDown4.Value = 127
         Raise(f.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(6, 2))
         f.CheckBox6.Checked = True
         Raise(f.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(6, 2))
-        Assert.Equal({"F0 41 10 00 00 75 12 10 00 00 6B 40 F7", "F0 41 10 00 00 75 12 10 00 00 6B 40 45 F7"}, Sent())
+        Assert.Equal({"F0 41 10 00 00 75 12 10 00 00 6B 50 F7", "F0 41 10 00 00 75 12 10 00 00 6B 50 35 F7"}, Sent())
     End Sub
 
     <Fact>

@@ -25,6 +25,8 @@ Public Class MapperTests
 
     <Fact>
     Public Sub KnobMappedToItsControllerAndOffRowSendsNothing()
+        ' A blank cell, as a loaded map may hold, matches no channel.
+        f.DataGridView1(1, 1).Value = ""
         StartMapping()
         ' Knob 2 (row 3) is off, Knob 1 (row 2) maps controller 14 to 20; channel 2 has no row.
         PlayAll("B0 0F 40", "B1 0E 40", "B0 0E 41")

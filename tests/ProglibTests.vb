@@ -49,7 +49,8 @@ Public Class ProglibTests
         Dim clicks = 0
         AddHandler p.Button3.Click, Sub()
                                         clicks += 1
-                                        If clicks = 30 Then p.CheckBox3.Checked = True
+                                        ' The tick is queued as the user's would be.
+                                        If clicks = 30 Then p.BeginInvoke(New Action(Sub() p.CheckBox3.Checked = True))
                                     End Sub
         Dim texts = WithDialogs(Sub() p.Button9.PerformClick())
         Dim rq = "F0 41 10 00 00 75 11 10 00 00 00 00 00 00 10 60 F7"
@@ -89,9 +90,9 @@ Public Class ProglibTests
         Try
             WithDialogs(Sub() p.Button10.PerformClick(), FileAnswer(list))
             Assert.Equal("A 01 Stage Piano 1234 A 02 Warm Pad........ ", p.RichTextBox1.Text)
-            ' A cancelled dialog leaves the list empty.
+            ' A cancelled dialog leaves the list as it was.
             WithDialogs(Sub() p.Button10.PerformClick())
-            Assert.Equal("", p.RichTextBox1.Text)
+            Assert.Equal("A 01 Stage Piano 1234 A 02 Warm Pad........ ", p.RichTextBox1.Text)
         Finally
             File.Delete(list)
         End Try

@@ -27,6 +27,7 @@ Public Class SympresTests
     Public Sub BoxSendsOneAndZero()
         s.CheckBox1.Checked = True
         s.CheckBox1.Checked = False
-        Assert.Equal({"F0 41 10 00 00 75 12 10 00 00 77 01 78 F7", "F0 41 10 00 00 75 12 10 00 00 77 00 79 F7"}, Sent())
+        s.CheckBox3.Checked = True
+        Assert.Equal({"F0 41 10 00 00 75 12 10 00 00 77 01 78 F7", "F0 41 10 00 00 75 12 10 00 00 77 00 79 F7", "F0 41 10 00 00 75 12 10 00 00 7A 01 75 F7"}, Sent())
     End Sub
 End Class

@@ -64,8 +64,8 @@ Public Class TonesTests
         Assert.Equal(129, t.DataGridView1.CurrentCell.RowIndex)
         Assert.All(Enumerable.Range(0, 7), Sub(c) Assert.Equal(Color.Yellow, t.DataGridView1(c, 129).Style.BackColor))
 
-        ' No tone has bank value 76.
-        Store("10 00 30 20", "54 4C 00")
+        ' No tone has bank value 6, though bank 64 holds that digit.
+        Store("10 00 30 20", "54 06 00")
         Assert.Equal({"Tone not found from Midi Dump ? Make sure you select Zone First and RD2000 is set to Midi In/Out"}, WithDialogs(Sub() t.Button3.PerformClick()))
     End Sub
 End Class

@@ -12,7 +12,8 @@ Public Class ZoneTests
     Public Sub SwitchSendsItsDT1()
         Dim z As zone = Forms.zone
         z.Show()
-        ClearSent()
+        ' Opening the window writes nothing.
+        Assert.Empty(Sent())
         z.CheckBox1.Checked = True
         z.CheckBox8.Checked = False
         Assert.Equal({"F0 41 10 00 00 75 12 10 00 01 3C 01 32 F7", "F0 41 10 00 00 75 12 10 00 01 40 00 2F F7"}, Sent())
