@@ -239,7 +239,7 @@ Module MidiInOut
             Array.Copy(mHdrData(idx).SyxData, 0, SyxString, SyxCount, n)
             SyxCount += n
             InVector(InCount).SyxLength += n
-            mSyxOpen = mHdrData(idx).SyxData(n - 1) <> &HF7
+            mSyxOpen = mHdrData(idx).SyxData(n - 1) <> EOX
             If PassSysex Then MidiSendLong(mHdrData(idx).SyxData, n)
             midiInAddBuffer(hIn, dwParam1, mHdrSize)
         ElseIf wMsg = MIM_DATA And MidiOpenIn Then
@@ -273,23 +273,23 @@ Module MidiInOut
             Dim isOn As Boolean = Val(g(5, row).Value) > 0
             Select Case row
                 Case 1
-                    If isOn And (st = &H80 Or st = &H90) Then midiOutShortMsg(hMidiOut, st Or outCh Or d1 << 8 Or d2 << 16)
+                    If isOn And (st = NOTE_OFF Or st = NOTE_ON) Then midiOutShortMsg(hMidiOut, st Or outCh Or d1 << 8 Or d2 << 16)
                 Case 2 To 25
-                    If st = &HB0 And d1 = Val(g(2, row).Value) Then
-                        If isOn Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
+                    If st = CONTROLLER_CHANGE And d1 = Val(g(2, row).Value) Then
+                        If isOn Then midiOutShortMsg(hMidiOut, CONTROLLER_CHANGE Or outCh Or outNo << 8 Or d2 << 16)
                         If Val(g(9, row).Value) > 0 Then
                             mMain.SysexValue(New DataGridViewCellEventArgs(6, row), d2)
                             If mMain.CheckBox6.Checked Then mMain.Sysex1() Else mMain.Midilong()
                         End If
                     End If
                 Case 26
-                    If isOn And st = &HE0 Then midiOutShortMsg(hMidiOut, &HE0 Or outCh Or d1 << 8 Or d2 << 16)
+                    If isOn And st = PITCH_BEND Then midiOutShortMsg(hMidiOut, PITCH_BEND Or outCh Or d1 << 8 Or d2 << 16)
                 Case 27
-                    If isOn And st = &H90 And d1 = Val(g(2, row).Value) Then midiOutShortMsg(hMidiOut, &HB0 Or outCh Or outNo << 8 Or d2 << 16)
+                    If isOn And st = NOTE_ON And d1 = Val(g(2, row).Value) Then midiOutShortMsg(hMidiOut, CONTROLLER_CHANGE Or outCh Or outNo << 8 Or d2 << 16)
                 Case 28
-                    If isOn And st = &HD0 Then midiOutShortMsg(hMidiOut, &HD0 Or outCh Or d1 << 8)
+                    If isOn And st = CHANNEL_PRESSURE Then midiOutShortMsg(hMidiOut, CHANNEL_PRESSURE Or outCh Or d1 << 8)
                 Case 29
-                    If isOn And st = &HA0 Then midiOutShortMsg(hMidiOut, &HA0 Or outCh Or d1 << 8 Or d2 << 16)
+                    If isOn And st = POLY_KEY_PRESS Then midiOutShortMsg(hMidiOut, POLY_KEY_PRESS Or outCh Or d1 << 8 Or d2 << 16)
             End Select
         Next row
     End Sub
