@@ -241,12 +241,12 @@ Partial Friend Class FrmMain
         Call CloseMidiPort()
     End Sub
 
-    Private Sub InCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs) Handles InCombo.SelectedIndexChanged
+    Private Sub InCombo_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles InCombo.SelectedIndexChanged
         ' SelectedIndex is -1 when nothing is selected, and that -1 is what gets stored on close.
         mDevIn = InCombo.SelectedIndex
     End Sub
 
-    Private Sub OutCombo_SelectedIndexclick(eventSender As Object, eventArgs As EventArgs) Handles OutCombo.SelectedIndexChanged
+    Private Sub OutCombo_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles OutCombo.SelectedIndexChanged
         mDevOut = OutCombo.SelectedIndex
     End Sub
 End Class
