@@ -117,7 +117,7 @@ Partial Public Class Trem
             tts = cvve + p + eec + rrv
             ' Values are stored offset by 32768, so 32773 becomes 5 and 32768 becomes 0. A raw
             ' value below 32768 gives a negative number.
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' Only 0 or 1 sets the box; any other value leaves it as it was. This holds for every
             ' checkbox field below.
             If valx = 0 Then CheckBox2.Checked = False
@@ -128,7 +128,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' Setting a TrackBar Value outside its Minimum to Maximum throws
             ' ArgumentOutOfRangeException, which ends the load at hell. The ranges set in the
             ' designer must cover every value the instrument sends.
@@ -139,7 +139,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             'Trem lfo wave 3 point
@@ -148,7 +148,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' SelectedIndex must be -1 or below the item count, or it throws. -1 clears the
             ' selection instead of failing.
             ComboBox3.SelectedIndex = valx
@@ -158,7 +158,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             'Trem Lfo Depth2
@@ -167,7 +167,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             'Trem lfo mod wheel
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
@@ -175,7 +175,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             'Trem lfo input level
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
@@ -183,7 +183,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             'Trem lfo output in level
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
@@ -191,7 +191,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             'Trem lfo stereo width
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
@@ -199,7 +199,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             'Trem lfo stereo balance
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 175, 2), 16) * 4096
@@ -207,7 +207,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
 
         End If
@@ -222,7 +222,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             'Trem siesta time
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
@@ -230,7 +230,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             'Trem lfo depth 3
@@ -239,7 +239,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             'Trem lfo waveform
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
@@ -247,7 +247,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             'Trem wave 3 point
@@ -256,7 +256,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox3.SelectedIndex = valx
             'Trem Bpm Sync
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
@@ -264,7 +264,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             'Trem Lfo Depth2
@@ -273,7 +273,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             'Trem Lfo mod wheel
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
@@ -281,7 +281,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             ' This field and the next two reuse TrackBar4, TrackBar5 and TrackBar6, as the Normal
             ' layout does for its last three fields.
@@ -290,21 +290,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 166, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 175, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 178, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             ' Tremolo Curve
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 187, 2), 16) * 4096
@@ -312,7 +312,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 193, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 196, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
 
         End If
@@ -326,21 +326,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 70, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 79, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 82, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
@@ -348,14 +348,14 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox3.SelectedIndex = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 103, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 106, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
@@ -363,35 +363,35 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 130, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 142, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 154, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 166, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 175, 2), 16) * 4096
@@ -399,21 +399,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox4.SelectedIndex = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 187, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 190, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 193, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 196, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 199, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 202, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 205, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 208, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
 
         End If
@@ -428,7 +428,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
@@ -436,56 +436,56 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox3.SelectedIndex = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 79, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 82, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 94, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 103, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 106, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox4.SelectedIndex = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 118, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 130, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 142, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 154, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
@@ -493,7 +493,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' ComboBox5 and ComboBox6 are filled by index only. Their item order must follow the
             ' instrument's value order.
             ComboBox5.SelectedIndex = valx
@@ -502,7 +502,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 187, 2), 16) * 4096
@@ -510,14 +510,14 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 193, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 196, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ComboBox6.SelectedIndex = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 199, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 202, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 205, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 208, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox5.Checked = False
             If valx = 1 Then CheckBox5.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 211, 2), 16) * 4096
@@ -525,28 +525,28 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 217, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 220, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 223, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 226, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 229, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 232, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 235, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 238, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 241, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 244, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar9.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 247, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 250, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 253, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 256, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
         End If
 
@@ -558,7 +558,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
@@ -566,7 +566,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 79, 2), 16) * 4096
@@ -574,84 +574,84 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 94, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 103, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 106, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 118, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 130, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 142, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 154, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 166, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 175, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 178, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar9.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 187, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 190, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 193, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 196, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar13.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 199, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 202, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 205, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 208, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar12.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 211, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 214, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 217, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 220, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' Shown 15 lower than received, so a raw value of 15 puts the bar at 0 and 20 puts it
             ' at 5. The bar's Minimum must allow a received 0, which shows as -15.
             TrackBar11.Value = valx - 15
@@ -660,7 +660,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 229, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 232, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' The same shift of 15 applies to TrackBar10 in this layout.
             TrackBar10.Value = valx - 15
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 235, 2), 16) * 4096
@@ -668,7 +668,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 241, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 244, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' TrackBar15 comes before TrackBar14 here; the control numbers do not follow field
             ' order.
             TrackBar15.Value = valx
@@ -677,7 +677,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 253, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 256, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 259, 2), 16) * 4096
@@ -685,21 +685,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 265, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 268, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar14.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 271, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 274, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 277, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 280, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar17.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 283, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 286, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 289, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 292, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar16.Value = valx
         End If
         ' Reads 10 fields, from 55 to 163, and needs the reply to reach character 173. This is the
@@ -710,7 +710,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
@@ -718,14 +718,14 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 79, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 82, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
@@ -733,7 +733,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 103, 2), 16) * 4096
@@ -741,21 +741,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 118, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 130, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' Shown one higher than received, so a raw 0 puts the bar at 1. TrackBar4's Maximum
             ' must allow the largest received value plus one.
             TrackBar4.Value = valx + 1
@@ -764,21 +764,21 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 154, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 166, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
         End If
         ' Reads 19 fields, from 55 to 271, and needs the reply to reach character 281. It follows
@@ -790,7 +790,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 61, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 64, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox4.Checked = False
             If valx = 1 Then CheckBox4.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 67, 2), 16) * 4096
@@ -798,7 +798,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 73, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 76, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox2.Checked = False
             If valx = 1 Then CheckBox2.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 79, 2), 16) * 4096
@@ -806,84 +806,84 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 85, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 88, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar1.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 91, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 94, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 97, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 100, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar2.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 103, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 106, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 109, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 112, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar3.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 115, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 118, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 121, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 124, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar4.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 127, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 130, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 133, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 136, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar5.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 139, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 142, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 145, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 148, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar6.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 151, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 154, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 157, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 160, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar7.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 163, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 166, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 169, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 172, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar8.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 175, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 178, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 181, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 184, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar9.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 187, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 190, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 193, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 196, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar13.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 199, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 202, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 205, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 208, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar12.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 211, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 214, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 217, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 220, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             ' Unlike the Rotary layout, TrackBar11 and TrackBar10 get the value unshifted here.
             ' The same bar can therefore need a different range for each type.
             TrackBar11.Value = valx
@@ -892,7 +892,7 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 229, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 232, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             If valx = 0 Then CheckBox3.Checked = False
             If valx = 1 Then CheckBox3.Checked = True
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 235, 2), 16) * 4096
@@ -900,28 +900,28 @@ Partial Public Class Trem
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 241, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 244, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar10.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 247, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 250, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 253, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 256, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar14.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 259, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 262, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 265, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 268, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar15.Value = valx
             cvve = Convert.ToInt32(Mid(RichTextBox1.Text, 271, 2), 16) * 4096
             p = Convert.ToInt32(Mid(RichTextBox1.Text, 274, 2), 16) * 256
             eec = Convert.ToInt32(Mid(RichTextBox1.Text, 277, 2), 16) * 16
             rrv = Convert.ToInt32(Mid(RichTextBox1.Text, 280, 2), 16)
             tts = cvve + p + eec + rrv
-            valx = Int((tts)) - 32768
+            valx = tts - 32768
             TrackBar16.Value = valx
 
         End If
