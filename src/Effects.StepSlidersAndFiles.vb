@@ -12,49 +12,11 @@ Partial Public Class Effects
     Friend WithEvents TrackBar10 As System.Windows.Forms.TrackBar
 
     Private Sub TrackBar21_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar21.Scroll
-        ' Only these two exact item texts send a message; with any other effect the slider moves
-        ' without the instrument being told.
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            ' Sysex3 reads these shared fields, so all of them must be set before the call; only
-            ' sysxd differs from the TrackBar22 handler.
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 99
-            sysxe = 8
-            sysxf = 0
-            ' Int floors the quotient to give the high four bits; for a value of 37, 37 / 16 =
-            ' 2.3125 gives 2.
-            sysxg = Int(TrackBar21.Value / 16)
-            sysxh = TrackBar21.Value
-            ' Subtracting 16 until the result is at most 15 leaves the low four bits, equal to
-            ' Value Mod 16 for non-negative values; 37 becomes 21, then 5.
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar21, 99)
     End Sub
 
     Private Sub TrackBar22_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar22.Scroll
-        If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
-            sysxa = 16
-            sysxb = 0
-            sysxc = sysxc1
-            sysxd = 103
-            sysxe = 8
-            sysxf = 0
-            sysxg = Int(TrackBar22.Value / 16)
-            sysxh = TrackBar22.Value
-            While sysxh > 15
-                sysxh = sysxh - 16
-            End While
-            TextBox1.Text = sysxg
-            TextBox2.Text = sysxh
-            Progedit.Sysex3()
-        End If
+        SendStep(TrackBar22, 103)
     End Sub
 
     ' Slicer and Step Filter parameters sit four apart from 7 (TrackBar1 7 ... TrackBar22 103);
@@ -96,17 +58,25 @@ Partial Public Class Effects
         SendStep(TrackBar20, 91)
     End Sub
 
-    ''' <summary>Sends a Slicer or Step Filter slider's value to its address, as TrackBar21 does.</summary>
+    ''' <summary>Sends a Slicer or Step Filter slider's value to its address.</summary>
     Private Sub SendStep(ByVal bar As TrackBar, ByVal address As Integer)
+        ' Only these two exact item texts send a message; with any other effect the slider moves
+        ' without the instrument being told.
         If ComboBox2.Text = "25 Slicer" Or ComboBox2.Text = "14 Step Filter" Then
+            ' Sysex3 reads these shared fields, so all of them must be set before the call; only
+            ' sysxd differs from one slider to the next.
             sysxa = 16
             sysxb = 0
             sysxc = sysxc1
             sysxd = address
             sysxe = 8
             sysxf = 0
+            ' Int floors the quotient to give the high four bits; for a value of 37, 37 / 16 =
+            ' 2.3125 gives 2.
             sysxg = Int(bar.Value / 16)
             sysxh = bar.Value
+            ' Subtracting 16 until the result is at most 15 leaves the low four bits, equal to
+            ' Value Mod 16 for non-negative values; 37 becomes 21, then 5.
             While sysxh > 15
                 sysxh = sysxh - 16
             End While
